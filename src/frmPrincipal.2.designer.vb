@@ -1,0 +1,53 @@
+Partial Class frmPrincipal
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PanelFondo As System.Windows.Forms.Panel
+    Friend WithEvents SeparacionInferior As System.Windows.Forms.Panel
+    Friend WithEvents SeparacionSuperior As System.Windows.Forms.Panel
+    Friend WithEvents tmrIdiomas As System.Windows.Forms.Timer
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents cmdnuevo As System.Windows.Forms.Button
+    Friend WithEvents cmdmodificar As System.Windows.Forms.Button
+    Friend WithEvents cmdeliminar As System.Windows.Forms.Button
+    Friend WithEvents bt_cancelar As System.Windows.Forms.Button
+    Friend WithEvents bt_aceptar As System.Windows.Forms.Button
+    Friend WithEvents bt_salir As System.Windows.Forms.Button
+    Friend WithEvents pic_icono As System.Windows.Forms.PictureBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents lb_titulosubfamilias As System.Windows.Forms.Label
+    Friend WithEvents PanelTactil_subfamilias As PanelTactil2017.PanelTactil
+    Friend WithEvents Lb_situacion As System.Windows.Forms.Label
+    Friend WithEvents Panel_productosincluidos As System.Windows.Forms.Panel
+    Friend WithEvents lb_stoproductos As System.Windows.Forms.Label
+    Friend WithEvents bt_anadir_productos As System.Windows.Forms.Button
+    Friend WithEvents lb_texto_familia As System.Windows.Forms.Label
+    Friend WithEvents Panel_lista_producto As System.Windows.Forms.Panel
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents grid_productos As System.Windows.Forms.DataGridView
+    Friend WithEvents Panel_datos_subfamilia As System.Windows.Forms.Panel
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents lb_tipofamilia As System.Windows.Forms.Label
+    Friend WithEvents picimagensubfamilia As System.Windows.Forms.PictureBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents bt_colorsubfamilia As System.Windows.Forms.Button
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Check_mostrarcaja_si As System.Windows.Forms.CheckBox
+    Friend WithEvents txt_posicionpantalla As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents txt_descripcionnumerica As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents txt_nombresubfamilia As System.Windows.Forms.TextBox
+    Friend WithEvents lb_nif As System.Windows.Forms.Label
+    Friend WithEvents PanelTactil_productos As PanelTactil2017.PanelTactil
+    Friend WithEvents cb_familias As System.Windows.Forms.ComboBox
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents LineaHorizontal2 As LineaHorizontal.LineaHorizontal
+    Friend WithEvents LineaHorizontal1 As LineaHorizontal.LineaHorizontal
+    Friend WithEvents bt_salir1 As System.Windows.Forms.Button
+    Friend WithEvents ct_buscar_n As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+End Class

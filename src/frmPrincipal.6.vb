@@ -1,0 +1,457 @@
+Imports System.IO
+Imports UtilidadesNet
+
+Partial Public Class frmPrincipal
+    Inherits Form
+
+    Function obtenerCodProdXcodSubFamilia(codSubfamilia As Integer) As Integer
+        Dim consulta As String = My.Resources.obtenerCodProducto & codSubfamilia
+        Dim dr As DataTableReader = ConsultaBD_DataTableReader(consulta)
+        Dim codProducto As Integer = -1
+        If dr.Read Then
+            ' -1 means no product for this subfamily, either because no row came back or because
+            ' the column was null.
+            codProducto = IIf(IsDBNull(dr(My.Resources.CodigoProducto)), -1, dr(My.Resources.CodigoProducto))
+        End If
+        dr.Close()
+        Return codProducto
+    End Function
+
+    ''' <summary>
+    ''' Same rule as ObtenerCodigoSubFamilia: 1 unless tag_codigo is positive, otherwise the last
+    ''' product code plus one.
+    ''' </summary>
+    Function ObtenerCodigoProducto() As Long
+        Dim Codigo As Long = 1
+        Dim dr As DataTableReader = ConsultaBD_DataTableReader(My.Resources.obtenerUltimoCodigoProducto)
+        If dr.Read Then
+            Dim elCodigo As Long = IIf(IsDBNull(dr(My.Resources.tag_codigo)), 0, dr(My.Resources.tag_codigo))
+            If elCodigo > 0 Then
+                Codigo = IIf(IsDBNull(dr(My.Resources.tag_ultimocodigo)), 1, dr(My.Resources.tag_ultimocodigo) + 1)
+            End If
+        End If
+        dr.Close()
+        Return Codigo
+    End Function
+    ''' <summary>
+    ''' Returns 1 when no row comes back, or when tag_codigo is null, zero or negative. Otherwise it
+    ''' returns the last code plus one, so tag_codigo 3 and tag_ultimocodigo 41 give 42.
+    ''' </summary>
+    Function ObtenerCodigoSubFamilia() As Long
+        Dim Codigo As Long = 1
+        Dim dr As DataTableReader = ConsultaBD_DataTableReader(My.Resources.ObtenerCodigoSubFamilia)
+        If dr.Read Then
+            Dim elCodigo As Long = IIf(IsDBNull(dr(My.Resources.tag_codigo)), 0, dr(My.Resources.tag_codigo))
+            If elCodigo > 0 Then
+                Codigo = IIf(IsDBNull(dr(My.Resources.tag_ultimocodigo)), 1, dr(My.Resources.tag_ultimocodigo) + 1)
+            End If
+        End If
+        dr.Close()
+        Return Codigo
+    End Function
+
+    Private Function comprobarDatosAltaSubfamilia() As Boolean
+        Dim resultado As Boolean = False
+        If txt_nombresubfamilia.Text.Length > 0 Then
+            If txt_posicionpantalla.Text.Length > 0 Then
+
+            Else
+                ' The missing screen position is reported, and focus goes to that box so the user
+                ' can type it.
+                Dim boton_pulsado As MsgBoxResult = MsgBox(My.Resources.faltaposicionparasubfamilia, MsgBoxStyle.Information, My.Resources.aviso)
+                txt_posicionpantalla.Focus()
+
+            End If
+        Else
+            ' An empty name ticks Check_mostrarcaja_si instead of showing a message.
+            Check_mostrarcaja_si.Checked = True
+        End If
+        Return resultado
+    End Function
+    Private Sub bt_colorsubfamilia_Click(sender As Object, e As EventArgs) Handles bt_colorsubfamilia.Click
+        Dim MiDialogoColor As New ColorDialog()
+        If MiDialogoColor.ShowDialog() = DialogResult.OK Then
+            ' ToArgb packs the colour into one signed Integer, and Tag keeps it as decimal text.
+            ' Opaque red (FF FF 00 00) becomes -65536.
+            Dim colorSubFamilia As String = MiDialogoColor.Color.ToArgb
+            If colorSubFamilia.Length > 0 Then
+
+                sender.Tag = colorSubFamilia
+                sender.BackColor = MiDialogoColor.Color
+            End If
+            ' This is set only after OK, so cancelling the dialog keeps the previous colour.
+            colorElegidoSubfamilia = bt_colorsubfamilia.Tag
+        End If
+    End Sub
+    Private Sub picimagensubfamilia_Click(sender As Object, e As EventArgs) Handles picimagensubfamilia.Click
+        Dim nuevoFicheroOpen As New OpenFileDialog()
+        nuevoFicheroOpen.Title = My.Resources.seleccionarImagenSubFamilia + txt_nombresubfamilia.Text
+        nuevoFicheroOpen.InitialDirectory = Application.StartupPath
+        nuevoFicheroOpen.Filter = My.Resources.filtroImagen
+        nuevoFicheroOpen.FilterIndex = 1
+        nuevoFicheroOpen.RestoreDirectory = True
+
+        If nuevoFicheroOpen.ShowDialog() = DialogResult.OK Then
+
+            Dim ficheroCompleto As String = nuevoFicheroOpen.FileName
+            If ficheroCompleto.Length > 0 Then
+                If ficheroCompleto.Length > 0 Then
+                    If tamañoImagenCorrecto(ficheroCompleto) = True Then
+                        ' The full path is stored in Tag before loading, so the chosen file stays
+                        ' available after the picture is shown.
+                        picimagensubfamilia.Tag = ficheroCompleto
+                        picimagensubfamilia.Load(ficheroCompleto)
+
+                    Else
+                        Dim boton_pulsado As MsgBoxResult = MsgBox(My.Resources.tamaño_imagen_demasiado_grande, MsgBoxStyle.Information, My.Resources.aviso_imagen)
+
+                    End If
+                End If
+
+            End If
+        End If
+    End Sub
+    Private Function tamañoImagenCorrecto(ficheroCompleto As String) As Boolean
+        Dim hayEspacio As Boolean = False
+        Dim tam As Double = getTamFile(ficheroCompleto)
+        ' The limit is 50 KB. getTamFile rounds to two decimals first, so 51,200 bytes gives 50.00
+        ' and passes, while 51,210 bytes gives 50.01 and is rejected. A missing file counts as 0
+        ' and passes.
+        If tam <= 50 Then hayEspacio = True
+        Return hayEspacio
+    End Function
+    Function getTamFile(ByVal path As String) As Double
+        Dim archivo As New FileInfo(path)
+        If archivo.Exists Then
+            ' Math.Round with no mode rounds halves to the even digit.
+            getTamFile = Math.Round(archivo.Length / 1024, 2)
+        Else
+            getTamFile = 0
+        End If
+    End Function
+    Private Sub cb_familias_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cb_familias.SelectedIndexChanged
+        ElCodigoFamiliaLiga = cb_familias.SelectedItem
+        ' literalConsulta doubles each comillas in the family name so the value stays inside the
+        ' literal, and the closing comillas is added here.
+        Dim consulta As String = My.Resources.obtenercodigofamiliaX_ & literalConsulta(CStr(ElCodigoFamiliaLiga)) & My.Resources.comillas
+        Dim dr As DataTableReader = ConsultaBD_DataTableReader(consulta)
+
+        ' Only the last row's code is kept. With no rows, CodigoElegido keeps whatever value it
+        ' had before.
+        While dr.Read
+            CodigoElegido = dr(My.Resources.codigo_de_familia)
+        End While
+
+    End Sub
+    Public Sub buscarcodigofamilia()
+        ElCodigoFamiliaLiga = lb_tipofamilia.Text
+        Dim consulta As String = My.Resources.obtenercodigofamiliaX_ & literalConsulta(CStr(ElCodigoFamiliaLiga)) & My.Resources.comillas
+        Dim dr As DataTableReader = ConsultaBD_DataTableReader(consulta)
+
+        While dr.Read
+            CodigoElegido = dr(My.Resources.codigo_de_familia)
+        End While
+        dr.Close()
+
+    End Sub
+    Private Function literalConsulta(valor As String) As String
+        ' A null value becomes an empty string, and an empty comillas resource leaves the text
+        ' unchanged.
+        If valor Is Nothing Then Return ""
+        Dim comilla As String = My.Resources.comillas
+        If String.IsNullOrEmpty(comilla) Then Return valor
+        Return valor.Replace(comilla, comilla & comilla)
+    End Function
+    Private Sub txt_nombresubfamilia_Click(sender As Object, e As EventArgs) Handles txt_nombresubfamilia.Click
+        colorcajatexto()
+        txt_nombresubfamilia.Focus()
+        txt_nombresubfamilia.BackColor = color_foco
+    End Sub
+
+    Private Sub txt_descripcionnumerica_Click(sender As Object, e As EventArgs) Handles txt_descripcionnumerica.Click
+        colorcajatexto()
+        txt_descripcionnumerica.Focus()
+        txt_descripcionnumerica.BackColor = color_foco
+    End Sub
+
+    Private Sub txt_posicionpantalla_Click(sender As Object, e As EventArgs) Handles txt_posicionpantalla.Click
+        colorcajatexto()
+        txt_posicionpantalla.Focus()
+        txt_posicionpantalla.BackColor = color_foco
+    End Sub
+
+    Private Sub txt_nombresubfamilia_Enter(sender As Object, e As EventArgs) Handles txt_nombresubfamilia.Enter
+        colorcajatexto()
+        txt_nombresubfamilia.BackColor = color_foco
+    End Sub
+
+    Private Sub txt_descripcionnumerica_Enter(sender As Object, e As EventArgs) Handles txt_descripcionnumerica.Enter
+        colorcajatexto()
+        txt_descripcionnumerica.BackColor = color_foco
+    End Sub
+
+    Private Sub txt_posicionpantalla_Enter(sender As Object, e As EventArgs) Handles txt_posicionpantalla.Enter
+        colorcajatexto()
+        txt_posicionpantalla.BackColor = color_foco
+    End Sub
+
+    Private Sub txt_nombresubfamilia_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_nombresubfamilia.KeyPress
+        ' Enter (13) and Tab (9) move on through the boxes in the order name, numeric description,
+        ' screen position.
+        If Asc(e.KeyChar) = 13 Or Asc(e.KeyChar) = 9 Then
+            colorcajatexto()
+            txt_descripcionnumerica.Focus()
+            txt_descripcionnumerica.BackColor = color_foco
+        End If
+    End Sub
+
+    Private Sub txt_descripcionnumerica_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_descripcionnumerica.KeyPress
+        If Asc(e.KeyChar) = 13 Or Asc(e.KeyChar) = 9 Then
+            txt_posicionpantalla.Focus()
+            colorcajatexto()
+            txt_posicionpantalla.BackColor = color_foco
+        End If
+        ' Only digits and control keys such as backspace get through. Enter and Tab are control
+        ' keys, so they still reach the box after moving focus.
+        If Char.IsDigit(e.KeyChar) = True Then
+            e.Handled = False
+        ElseIf Char.IsControl(e.KeyChar) Then
+            e.Handled = False
+        Else
+            e.Handled = True
+        End If
+    End Sub
+
+    Private Sub txt_posicionpantalla_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_posicionpantalla.KeyPress
+        If Char.IsDigit(e.KeyChar) Then
+            e.Handled = False
+        ElseIf Char.IsControl(e.KeyChar) Then
+            e.Handled = False
+        Else
+            e.Handled = True
+        End If
+    End Sub
+
+    '-----------Espacio de otros componentes ----
+
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+        ' After 10 colour toggles the timer stops and resets the count, so enabling it again gives
+        ' a full blink run. From the normal colour it ends back on color_boton.
+        If tiempouno >= 10 Then
+            Timer1.Enabled = False
+            tiempouno = 0
+        Else
+            tiempouno += 1
+            If visibleboton_anadir_producto = False Then
+                bt_anadir_productos.BackColor = Color.Yellow
+                visibleboton_anadir_producto = True
+            Else
+                bt_anadir_productos.BackColor = color_boton
+                visibleboton_anadir_producto = False
+            End If
+        End If
+    End Sub
+    Private Sub ct_buscar_n_TextChanged(sender As Object, e As EventArgs) Handles ct_buscar_n.TextChanged
+        Call Filtrar_DataGridView(ct_buscar_n.Text, My.Resources.columnaBuscarProducto, grid_productos)
+
+    End Sub
+
+    Private Sub frmPrincipal_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        ' Clearing the shared field lets the next Instance call build a fresh form instead of
+        ' activating a closed one.
+        instancia = Nothing
+    End Sub
+
+    Private Sub bt_8_Click(sender As Object, e As EventArgs) Handles bt_8.Click, Button24.Click, bt_9.Click, Button25.Click, bt_6.Click, Button26.Click, bt_5.Click, Button27.Click, bt_4.Click, Button28.Click, bt_1.Click, bt_2.Click, bt_3.Click, bt_7.Click, Button32.Click, bt_0.Click, Button33.Click, bt_ce.Click, Button11.Click, Button13.Click, Button10.Click, Button14.Click, Button9.Click, Button15.Click, Button16.Click, Button17.Click, Button5.Click, Button2.Click, Button21.Click, Button22.Click, Button34.Click, Button35.Click, Button36.Click, Button23.Click, Button29.Click, Button30.Click, Button31.Click, Button12.Click
+        EscribirTeclado(sender)
+    End Sub
+
+    Sub EscribirTeclado(ByVal tecla As Object)
+        Dim numeroAS As Integer
+
+        If cajadeTextoselecionado Is Nothing = False Then
+            ' When the whole text is selected, a key press replaces it, like typing over a
+            ' selection. Otherwise the caret moves to the end and keys append.
+            If cajadeTextoselecionado.SelectionLength = cajadeTextoselecionado.Text.Length Then
+                cajadeTextoselecionado.Text = ""
+            End If
+            cajadeTextoselecionado.SelectionStart = cajadeTextoselecionado.Text.Length
+
+            Dim boton As Button = tecla
+            ' Tags longer than one character are named keys: "borrar" maps to backspace (8) and
+            ' "espacio" to space (32). A one-character tag is the character typed.
+            If boton.Tag.Length > 1 Then
+                If boton.Tag = "borrar" Then
+                    numeroAS = 8
+                Else
+                    If boton.Tag = "espacio" Then
+                        numeroAS = 32
+                    End If
+                End If
+            Else
+
+                Dim letrapulsada As Char = boton.Tag
+                Select Case cajadeTextoselecionado.Name
+                    ' Numeric boxes pass the key through textoSoloNumeros before it is typed.
+                    Case txt_posicionpantalla.Name, txt_descripcionnumerica.Name
+                        letrapulsada = textoSoloNumeros(boton.Tag)
+
+                End Select
+                numeroAS = Asc(letrapulsada)
+            End If
+            ' Any error while editing the text is skipped and the box keeps its current text.
+            On Error Resume Next
+            If cajadeTextoselecionado.ReadOnly = False Then
+                ' Backspace removes one character only when there is text, and 13 is never
+                ' appended.
+                If numeroAS = 8 And Len(cajadeTextoselecionado.Text) > 0 Then
+                    cajadeTextoselecionado.Text = cajadeTextoselecionado.Text.Substring(0, Len(cajadeTextoselecionado.Text) - 1)
+
+                Else
+
+                    If numeroAS <> 8 And numeroAS <> 13 Then cajadeTextoselecionado.Text = cajadeTextoselecionado.Text & Chr(numeroAS)
+                End If
+            End If
+            On Error GoTo 0
+        End If
+
+    End Sub
+
+    Private Sub txt_posicionpantalla_GotFocus(sender As Object, e As EventArgs) Handles txt_posicionpantalla.GotFocus, txt_descripcionnumerica.GotFocus, txt_nombresubfamilia.GotFocus
+        ' The box that gets focus becomes the target of the on-screen keyboard.
+        cajadeTextoselecionado = sender
+        sender.BackColor = colorear.ObtenerColor_Foco
+        sender.focus()
+    End Sub
+
+    Private Sub txt_posicionpantalla_LostFocus(sender As Object, e As EventArgs) Handles txt_posicionpantalla.LostFocus, txt_descripcionnumerica.LostFocus, txt_nombresubfamilia.LostFocus
+        sender.BackColor = colorear.ObtenercolorTextBox
+    End Sub
+
+#Region "Nuevoformulario"
+
+#Region "MANEJO DE INSTANCIAS"
+
+    Public Shared ReadOnly Property Instance(conexion As OleDb.OleDbConnection, disco As String, proc As String, idiomaTrad As String) As frmPrincipal
+        Get
+
+            ' Only one form exists at a time. Later calls bring the existing one forward, and
+            ' their arguments are ignored.
+            If instancia Is Nothing Then
+                instancia = New frmPrincipal(conexion, disco, proc, idiomaTrad)
+            Else
+                instancia.Activate()
+            End If
+            Return instancia
+        End Get
+    End Property
+
+
+#End Region
+
+    Public Sub lanzarPrincipal()
+
+        ObtenerdimensionTotales()
+        colorear.ColorearFormulario(Me)
+        redimensionar.ObtenerDimensiones(c_w, c_h)
+        redimensionar.CambiarTamaño(Me, Me.Width, Me.Height, c_w, c_h, True)
+        ' The new size is stored so later resizes scale from the current size, not the design
+        ' size.
+        c_w = Me.Width
+        c_h = Me.Height
+        TraducirMisControles()
+        color_letra = colorear.Obtenercolorletra
+        color_padre = colorear.ObtenercolorHijo
+        color_resalto = colorear.ObtenerColor_Resalto
+        color_boton = colorear.ObtenercolorFondoBoton
+        color_marcoboton = colorear.ObtenerColor_MarcoBoton
+        color_hijo = colorear.ObtenercolorHijo
+
+        color_letra = colorear.Obtenercolorletra
+        color_cajatexto = colorear.ObtenercolorTextBox
+        color_foco = colorear.ObtenerColor_Foco
+        color_barra = colorear.ObtenerColor_Barras
+
+    End Sub
+#Region "traducir"
+    Private Sub TraducirMisControles()
+        ' Translation runs only when the language differs from the es resource, and it uses
+        ' conexionGlobal.
+        If idiomaTraduccion <> My.Resources.es Then
+            Traducir = New IdiomasNet
+
+            Traducir.TraducirFormulario(conexionGlobal, Me)
+        End If
+
+    End Sub
+
+
+#End Region
+#Region "funcones"
+    Public Sub AbroConexionInformes()
+
+        Dim consulta As String = My.Resources.CONEXION & Application.StartupPath & My.Resources.ExecelInfo
+        ' This only builds the connection from the startup folder; it does not open it.
+        conexionInformes = New OleDb.OleDbConnection(consulta)
+
+    End Sub
+#End Region
+
+#Region "Codigo de la conexion"
+
+    'conexion de la base de datos 
+    Private Sub AbrirArchivoOpen()
+
+        Dim MiDialogoOpen As New OpenFileDialog()
+        MiDialogoOpen.Title = My.Resources.Abrir_base_de_datos
+        MiDialogoOpen.InitialDirectory = My.Resources.directorioInicialBD
+        MiDialogoOpen.Filter = My.Resources.filtroexcel
+        ' FilterIndex starts at 1, so 2 selects the second filter.
+        MiDialogoOpen.FilterIndex = 2
+        MiDialogoOpen.RestoreDirectory = True
+
+        If (MiDialogoOpen.ShowDialog() = DialogResult.OK) Then
+
+            Try
+                Dim FileName As String = MiDialogoOpen.FileName
+                If FileName.Length > 0 Then
+                    Dim consulta As String = My.Resources.CONEXION & FileName
+
+                    conexionGlobal = New OleDb.OleDbConnection(consulta)
+                    ' If Open fails, no message is shown and the new closed connection stays in
+                    ' conexionGlobal. The outer Catch reports errors from building it.
+                    Try
+                        conexionGlobal.Open()
+                    Catch ex As Exception
+
+                    End Try
+
+                End If
+
+            Catch Ex As Exception
+                MessageBox.Show(My.Resources.mensjae_error_archivo & Ex.Message)
+            End Try
+
+        Else
+
+        End If
+
+    End Sub
+    Public Function obtenerNombreBD() As String
+        Dim nombre As String = ""
+        ' The name is the file name up to its first dot, so "ventas.copia.mdb" gives "ventas".
+        ' Connections matching either provider use Database instead, and the result is
+        ' upper-cased.
+        nombre = Split(IO.Path.GetFileName(conexionGlobal.DataSource), ".")(0)
+        If LCase(conexionGlobal.ConnectionString).Contains(My.Resources.provider_xlsx) Or LCase(conexionGlobal.ConnectionString).Contains(My.Resources.provider_acces) Then
+            nombre = conexionGlobal.Database
+        End If
+
+        obtenerNombreBD = UCase(nombre)
+
+    End Function
+#End Region
+
+#End Region
+
+End Class
