@@ -36,6 +36,7 @@ Partial Public Class frmPrincipal
     '--------- Constructor -----------------------------------------------------
     Public Sub New(ByVal conexion As OleDb.OleDbConnection, ByVal disco As String, ByVal proc As String, ByVal idiomaTrad As String)
         MyBase.New()
+        InitializeComponent()
         m_conexion = conexion
         bd_sql = New ConexionNet(m_conexion)
         m_disco = disco
@@ -58,6 +59,7 @@ Partial Public Class frmPrincipal
 
     Public Sub New()
         MyBase.New()
+        InitializeComponent()
         ObtenerDisco_Procesador(m_disco, m_procesador)
         bd_sql = ConexionNet.AbrirConexion
         m_conexion = bd_sql._conexion

@@ -12,18 +12,18 @@ Partial Public Class frmPrincipal
                                           "Texto_Boton," &
                                           "PosicionPantalla," &
                                           "DescripcionNumerica " &
-                                          "from Subfamilias WHERE Codigo_Subfamilia='" & Trim(codsubfamilia) & "'"
-        Dim dtrDatos As DataTableReader = conexion.ConsultaBD_DataTableReader(strSQL)
+                                          "from Subfamilias WHERE Codigo_Subfamilia='" & Trim(codfamilia_sub) & "'"
+        Dim dtrDatos As DataTableReader = bd_sql.ConsultaBD_DataTableReader(strSQL)
 
         Do While dtrDatos.Read
 
             If dtrDatos("Color_SubFamilia").ToString.Length > 0 Then
 
                 bt_colorsubfamilia.BackColor = Color.FromArgb(255, Color.FromArgb(dtrDatos("Color_SubFamilia")))
-                strcolorsubfamilia = bt_colorsubfamilia.Tag
+                nombre_color = bt_colorsubfamilia.Tag
             Else
                 bt_colorsubfamilia.BackColor = color_boton
-                strcolorsubfamilia = bt_colorsubfamilia.Tag
+                nombre_color = bt_colorsubfamilia.Tag
             End If
             If Not IsDBNull(dtrDatos("Imagen_SubFamilia")) Then
                 If dtrDatos("Imagen_SubFamilia").ToString.Length > 0 Then
@@ -35,14 +35,14 @@ Partial Public Class frmPrincipal
                     End If
                     On Error GoTo 0
                 End If
-                imagen = dtrDatos("Imagen_SubFamilia")
+                codigo_sinimagen = dtrDatos("Imagen_SubFamilia")
             Else
                 On Error Resume Next
 
                 On Error GoTo 0
             End If
-            numeromostrarcaja = IIf(IsDBNull(dtrDatos("MostrarCajaSi")), "0", dtrDatos("MostrarCajaSi"))
-            If numeromostrarcaja = 0 Then
+            desc_nu = IIf(IsDBNull(dtrDatos("MostrarCajaSi")), "0", dtrDatos("MostrarCajaSi"))
+            If desc_nu = 0 Then
                 Check_mostrarcaja_si.Checked = False
             Else
                 Check_mostrarcaja_si.Checked = True
@@ -53,9 +53,9 @@ Partial Public Class frmPrincipal
         Loop
         dtrDatos.Close()
 
-        strSQL = "SELECT Nombre_Familia from Familias WHERE Codigo_Familia=" & codsubfamilia & ""
+        strSQL = "SELECT Nombre_Familia from Familias WHERE Codigo_Familia=" & codfamilia_sub & ""
 
-        dtrDatos = conexion.ConsultaBD_DataTableReader(strSQL)
+        dtrDatos = bd_sql.ConsultaBD_DataTableReader(strSQL)
 
         Do While dtrDatos.Read
 
@@ -79,12 +79,12 @@ Partial Public Class frmPrincipal
 
         Dim prodXsubFamilia As Integer
 
-        prodXsubFamilia = obtenerCodProdXcodSubFamilia(codsubfamilia)
+        prodXsubFamilia = obtenerCodProdXcodSubFamilia(codfamilia_sub)
 
-        Dim strSQL As String = "SELECT Producto_Incluido from Productos_Incluidos WHERE Codigo_Producto=" & prodXsubFamilia & ""
+        Dim strSQL As String = "SELECT codigo_producto AS Codigo_Producto_Incluido, Codigobarras_Producto AS CodBarras_Producto_Incluido, Texto_Boton, Imagen_Producto AS Imagen_Producto_Incluido, Color_Boton FROM Productos WHERE codigo_producto IN (SELECT Producto_Incluido from Productos_Incluidos WHERE Codigo_Producto=" & prodXsubFamilia & ")"
 
         Dim listaProductos As New List(Of Object)
-        Dim dtrDatos1 As DataTableReader = conexion.ConsultaBD_DataTableReader(strSQL)
+        Dim dtrDatos1 As DataTableReader = bd_sql.ConsultaBD_DataTableReader(strSQL)
 
         Do While dtrDatos1.Read
 
@@ -132,10 +132,10 @@ Partial Public Class frmPrincipal
         Dim numerofilasinsertadas As Integer
         Dim prodXsubFamilia As Integer
 
-        prodXsubFamilia = obtenerCodProdXcodSubFamilia(codsubfamilia)
+        prodXsubFamilia = obtenerCodProdXcodSubFamilia(codfamilia_sub)
         Dim strSQL1 As String
         strSQL1 = "SELECT count(Producto_Incluido) as Total from Productos_Incluidos WHERE Producto_Incluido =" & prodXsubFamilia
-        Dim dtrDatos1 As DataTableReader = conexion.ConsultaBD_DataTableReader(strSQL1)
+        Dim dtrDatos1 As DataTableReader = bd_sql.ConsultaBD_DataTableReader(strSQL1)
         Do While dtrDatos1.Read()
             numerofilasinsertadas = dtrDatos1("Total")
         Loop
@@ -143,13 +143,13 @@ Partial Public Class frmPrincipal
 
 
         If numerofilasinsertadas > 1 Then
-            conexion.GrabacionBD("INSERT INTO Productos_Incluidos (codigo_Producto,producto_Incluido) VALUES (" & prodXsubFamilia & "," & valor & ")")
+            bd_sql.GrabacionBD("INSERT INTO Productos_Incluidos (codigo_Producto,producto_Incluido) VALUES (" & prodXsubFamilia & "," & valor & ")")
             cargarproductosincluidos()
         Else
             MSGReturn = MsgBox("Desea insertar  ??", MsgBoxStyle.OkCancel)
             If MSGReturn = vbOK Then
-                conexion.GrabacionBD("INSERT INTO Productos_Incluidos (codigo_Producto,producto_Incluido) VALUES (" & prodXsubFamilia & "," & valor & ")")
-                codsubfamilia = 0
+                bd_sql.GrabacionBD("INSERT INTO Productos_Incluidos (codigo_Producto,producto_Incluido) VALUES (" & prodXsubFamilia & "," & valor & ")")
+                codfamilia_sub = 0
                 PantallaInicial()
 
             End If
@@ -173,7 +173,7 @@ Partial Public Class frmPrincipal
     Public Sub cargarlistaproductos()
         grid_productos.Visible = True
         Dim strSQL As String = "SELECT codigo_producto, texto_boton+' ' AS Descripcion, Codigobarras_Producto, '  ' AS Marca, Precio FROM Productos"
-        Dim dataProductos As DataTable = conexion.ConsultaBD_DataTable(strSQL)
+        Dim dataProductos As DataTable = bd_sql.ConsultaBD_DataTable(strSQL)
 
         grid_productos.DataSource = dataProductos
         grid_productos.Columns(0).Visible = False
@@ -187,9 +187,9 @@ Partial Public Class frmPrincipal
         grid_productos.Columns(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
         For Each dgvRow As DataGridViewRow In grid_productos.Rows
-            dgvRow.DefaultCellStyle.BackColor = ObtenercolorZoom2
+            dgvRow.DefaultCellStyle.BackColor = m_colorear.ObtenercolorZoom2
         Next
-        grdproducto.DataSource = dataProductos
+        m_BindingSource.DataSource = dataProductos
     End Sub
     Public Function Filtrar_DataGridView(texto As String, campo As String, ByVal DataGridView As DataGridView) As Integer
         'Reemplazamos ' por '' 
@@ -198,7 +198,7 @@ Partial Public Class frmPrincipal
         texto = texto.Replace("'", "''")
         'Si grdproducto.datasource = nothing, el datagridview esta vacio
         'y no hay datos para filtrar
-        If grdproducto.DataSource Is Nothing Then Return 0
+        If m_BindingSource.DataSource Is Nothing Then Return 0
 
         Try
             'colocamos un valor por defecto para el filtro
@@ -215,11 +215,11 @@ Partial Public Class frmPrincipal
                 End If
             End If
 
-            grdproducto.Filter = Filter
+            m_BindingSource.Filter = Filter
 
-            DataGridView.DataSource = grdproducto.DataSource
+            DataGridView.DataSource = m_BindingSource.DataSource
 
-            Return grdproducto.Count
+            Return m_BindingSource.Count
         Catch ex As Exception
             'si hay error mostramos el mensaje error
             Dim Msg As MsgBoxResult
@@ -244,12 +244,12 @@ Partial Public Class frmPrincipal
         Dim descripcion As String = grid_productos.Rows(rowIndex).Cells(1).Value.ToString
         Dim prodXsubFamilia As Integer
         strSQL = ""
-        prodXsubFamilia = obtenerCodProdXcodSubFamilia(codsubfamilia)
+        prodXsubFamilia = obtenerCodProdXcodSubFamilia(codfamilia_sub)
 
         strSQL = "INSERT INTO Productos_Incluidos (codigo_Producto,producto_Incluido) VALUES (" & prodXsubFamilia & ","
 
         strSQL = strSQL & " '" & cod_producto & ","
-        conexion.Insert_BD_Local("Productos_Incluidos", strSQL, "", False, "")
+        bd_sql.Insert_BD_Local("Productos_Incluidos", strSQL, "", False, "")
 
         cargarproductosincluidos()
         bt_anadir_productos.Visible = True
@@ -277,15 +277,14 @@ Partial Public Class frmPrincipal
 
 
             strSQL = ""
-            prodXsubFamilia = obtenerCodProdXcodSubFamilia(codsubfamilia)
+            prodXsubFamilia = obtenerCodProdXcodSubFamilia(codfamilia_sub)
 
             If PerteneASubfamilia(prodXsubFamilia, cod_producto) = True Then
                 MSGReturn = MsgBox("Ya existe dentro de la subfamilia", vbInformation, "ERROR")
 
             Else
-                strSQL = "INSERT INTO Productos_Incluidos (codigo_Producto,producto_Incluido) VALUES (" & prodXsubFamilia & ","
-                strSQL = strSQL & " '" & cod_producto & ","
-                conexion.Insert_BD_Local("Productos_Incluidos", strSQL, "", False, "")
+                strSQL = "codigo_Producto=" & prodXsubFamilia & "|producto_Incluido=" & cod_producto & "|"
+                bd_sql.Insert_BD_Local("Productos_Incluidos", strSQL, "", False, "")
                 cargarproductosincluidos()
                 bt_anadir_productos.Visible = True
 
@@ -305,7 +304,7 @@ Partial Public Class frmPrincipal
 
         strsql = "SELECT * FROM Productos_Incluidos WHERE Codigo_Producto=" & codPadre & " AND Producto_Incluido=" & codHijo
 
-        dtrDatos = conexion.ConsultaBD_DataTableReader(strsql)
+        dtrDatos = bd_sql.ConsultaBD_DataTableReader(strsql)
 
         If dtrDatos.Read Then
             PerteneASubfamilia = True
@@ -318,17 +317,17 @@ Partial Public Class frmPrincipal
 
         strSQL = ""
 
-        strSQL = strSQL & "Activo = " & -1 & ","
+        strSQL = strSQL & "Activo=" & -1 & "|"
 
         MSGReturn = MsgBox("¿Esta seguro de eliminar la subfamilia   " & txt_nombresubfamilia.Text & "  ??", MsgBoxStyle.OkCancel)
         If MSGReturn = vbOK Then
-            conexion.Delete_BD_Local("Subfamilias", "", False, "Codigo_Subfamilia=" & codsubfamilia)
+            bd_sql.Delete_BD_Local("Subfamilias", "", False, "Codigo_Subfamilia=" & codfamilia_sub)
             Dim prodXsubFamilia As Integer
-            prodXsubFamilia = obtenerCodProdXcodSubFamilia(codsubfamilia)
-            conexion.Delete_BD_Local("Productos_Incluidos", "", False, "codigo_producto=" & prodXsubFamilia)
-            conexion.Update_BD_Local("Productos", strSQL, "", False, "Codigo_subfamilia=" & prodXsubFamilia & "", False, "", "", "", -1)
-            conexion.Update_BD_Local("Productos", strSQL, "", False, "Codigo_subfamilia=" & codsubfamilia, False, "", "", "", -1)
-            codsubfamilia = 0
+            prodXsubFamilia = obtenerCodProdXcodSubFamilia(codfamilia_sub)
+            bd_sql.Delete_BD_Local("Productos_Incluidos", "", False, "codigo_producto=" & prodXsubFamilia)
+            bd_sql.Update_BD_Local("Productos", strSQL, "", False, "Codigo_subfamilia=" & prodXsubFamilia & "", False, "", "", "", -1)
+            bd_sql.Update_BD_Local("Productos", strSQL, "", False, "Codigo_subfamilia=" & codfamilia_sub, False, "", "", "", -1)
+            codfamilia_sub = 0
             PantallaInicial()
         End If
     End Sub
@@ -368,7 +367,7 @@ Partial Public Class frmPrincipal
         cb_familias.Left = lb_tipofamilia.Left
 
         cb_familias.SelectedIndex = 0
-        tipoaccion = "Nuevo_registro"
+        tipo_accion = "Nuevo_registro"
         cargarultimocodigo()
 
 

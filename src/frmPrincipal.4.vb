@@ -12,7 +12,7 @@ Partial Public Class frmPrincipal
         Dim dat As DataTableReader
 
         sql = N(4166)
-        dat = conexion.ConsultaBD_DataTableReader(sql)
+        dat = bd_sql.ConsultaBD_DataTableReader(sql)
         While dat.Read
             ' Only the last row read is kept; a null code or no rows at all leaves 0.
             codigos = IIf(IsDBNull(dat(N(4283))), 0, dat(N(4283)))
@@ -24,7 +24,7 @@ Partial Public Class frmPrincipal
         Dim sql As String
         Dim dat As DataTableReader
         sql = N(4294)
-        dat = conexion.ConsultaBD_DataTableReader(sql)
+        dat = bd_sql.ConsultaBD_DataTableReader(sql)
         While dat.Read
             ' Items are appended to whatever the list already holds.
             cb_familias.Items.Add(dat(N(654)))
@@ -66,7 +66,8 @@ Partial Public Class frmPrincipal
 
     Private Sub cmdmodificar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdmodificar.Click
 
-        accioneliminar = N(4825)
+        NumDocum = codfamilia_sub
+        tipo_accion = N(4825)
         bt_cancelar.Visible = True
         bt_aceptar.Visible = True
         cmdmodificar.Visible = False

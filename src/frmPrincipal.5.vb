@@ -7,6 +7,12 @@ Partial Public Class frmPrincipal
     Dim NumDocum As Long
 
     Dim tipo_accion As String
+    ' The actions that Bt_Aceptar_Click carries out, and the tables it writes.
+    Const C00001 As String = "Nuevo_registro"
+    Const C00002 As String = "Modificar_registro"
+    Const tablaFamilia As String = "TbFamilia"
+    Const tablaFamiliaEspecial As String = "TbFamiliaEspecial"
+    Const tablaSubFamilia As String = "TbSubFamilia"
     Dim imagen_subfamilias As String
     Dim Nom_fto_SubFamilia As String
     Dim ncaja_subfamilia As Integer
@@ -28,7 +34,7 @@ Partial Public Class frmPrincipal
         'Accion a realizar:Insertar una nueva Sub-familia
         If tipo_accion = C00001 Then
 
-            If Not CampoVacioGrupoSeguridad() Then
+            If Not comprobarDatosAltaSubfamilia() Then
 
 
                 'En caso de que Acepte. 
@@ -85,7 +91,7 @@ Partial Public Class frmPrincipal
                 sql = sql & "en_carta=" & 0 & "|"
                 sql = sql & "orden=" & ordensql & "|"
 
-                ConexionBD.Insert_BD_Local(tablaFamilia, sql, "", False, "")
+                bd_sql.Insert_BD_Local(tablaFamilia, sql, "", False, "")
 
 
                 sql = "id_especial=" & codigo_especial & "|"
@@ -93,7 +99,7 @@ Partial Public Class frmPrincipal
                 sql = sql & "tipo=" & 0 & "|"
 
                 'Grabo un 1 en la familias especiales
-                ConexionBD.Insert_BD_Local(tablaFamiliaEspecial, sql, "", False, "")
+                bd_sql.Insert_BD_Local(tablaFamiliaEspecial, sql, "", False, "")
 
 
                 'Almaceno en la BD,los Productos de la SubFamilia
@@ -114,7 +120,7 @@ Partial Public Class frmPrincipal
                 sql = sql & "tipo=" & codigo_especial & "|"
                 sql = sql & "cod_producto=" & Cod_Producto_ & "|"
 
-                ConexionBD.Insert_BD_Local(tablaSubFamilia, sql, "", False, "")
+                bd_sql.Insert_BD_Local(tablaSubFamilia, sql, "", False, "")
 
                 ' Advances the current sub-family number after a successful insert.
                 NumDocum = NumDocum + 1
@@ -133,7 +139,7 @@ Partial Public Class frmPrincipal
 
             Dim valores As String = ""
 
-            If Not CampoVacioGrupoSeguridad() Then
+            If Not comprobarDatosAltaSubfamilia() Then
 
                 If Check_mostrarcaja_si.Checked = True Then
                     ncaja_subfamilia = 1
@@ -184,7 +190,7 @@ Partial Public Class frmPrincipal
                 sql = sql & "en_carta=" & 0 & "|"
                 sql = sql & "orden=" & ordensql & "|"
 
-                ConexionBD.Update_BD_Local(tablaFamilia, sql, "", False, " cod_producto=" & codigoProducto, False, "", "", "", -1)
+                bd_sql.Update_BD_Local(tablaFamilia, sql, "", False, " cod_producto=" & codigoProducto, False, "", "", "", -1)
 
 
                 'Actualizamos en la tabla especial
@@ -193,7 +199,7 @@ Partial Public Class frmPrincipal
                 sql = sql & "tipo=" & 0 & "|"
 
                 'Grabo un 1 en la familias especiales
-                ConexionBD.Update_BD_Local(tablaFamiliaEspecial, sql, "", False, " cod_producto=" & codigoProducto, False, "", "", "", -1)
+                bd_sql.Update_BD_Local(tablaFamiliaEspecial, sql, "", False, " cod_producto=" & codigoProducto, False, "", "", "", -1)
 
 
                 'Actualizo en la BD,los Productos de la SubFamilia
@@ -210,7 +216,7 @@ Partial Public Class frmPrincipal
                 valores = valores & "tipo=" & codigo_especial & "|"
 
                 ' The sub-family row is matched by its own code, not by the product code.
-                ConexionBD.Update_BD_Local(tablaSubFamilia, valores, "", False, " cod_subfamilia=" & NumDocum, False, "", "", "", -1)
+                bd_sql.Update_BD_Local(tablaSubFamilia, valores, "", False, " cod_subfamilia=" & NumDocum, False, "", "", "", -1)
 
                 PantallaInicial()
 
@@ -218,7 +224,7 @@ Partial Public Class frmPrincipal
 
         End If
 
-        ' Runs for both actions even when CampoVacioGrupoSeguridad reports an empty field, so the
+        ' Runs for both actions even when comprobarDatosAltaSubfamilia reports an empty field, so the
         ' screen always returns to browse mode.
         cmdnuevo.Visible = True
         cmdeliminar.Visible = True

@@ -6,7 +6,7 @@ Partial Public Class frmPrincipal
 
     Function obtenerCodProdXcodSubFamilia(codSubfamilia As Integer) As Integer
         Dim consulta As String = My.Resources.obtenerCodProducto & codSubfamilia
-        Dim dr As DataTableReader = ConsultaBD_DataTableReader(consulta)
+        Dim dr As DataTableReader = bd_sql.ConsultaBD_DataTableReader(consulta)
         Dim codProducto As Integer = -1
         If dr.Read Then
             ' -1 means no product for this subfamily, either because no row came back or because
@@ -23,7 +23,7 @@ Partial Public Class frmPrincipal
     ''' </summary>
     Function ObtenerCodigoProducto() As Long
         Dim Codigo As Long = 1
-        Dim dr As DataTableReader = ConsultaBD_DataTableReader(My.Resources.obtenerUltimoCodigoProducto)
+        Dim dr As DataTableReader = bd_sql.ConsultaBD_DataTableReader(My.Resources.obtenerUltimoCodigoProducto)
         If dr.Read Then
             Dim elCodigo As Long = IIf(IsDBNull(dr(My.Resources.tag_codigo)), 0, dr(My.Resources.tag_codigo))
             If elCodigo > 0 Then
@@ -39,7 +39,7 @@ Partial Public Class frmPrincipal
     ''' </summary>
     Function ObtenerCodigoSubFamilia() As Long
         Dim Codigo As Long = 1
-        Dim dr As DataTableReader = ConsultaBD_DataTableReader(My.Resources.ObtenerCodigoSubFamilia)
+        Dim dr As DataTableReader = bd_sql.ConsultaBD_DataTableReader(My.Resources.ObtenerCodigoSubFamilia)
         If dr.Read Then
             Dim elCodigo As Long = IIf(IsDBNull(dr(My.Resources.tag_codigo)), 0, dr(My.Resources.tag_codigo))
             If elCodigo > 0 Then
@@ -80,7 +80,7 @@ Partial Public Class frmPrincipal
                 sender.BackColor = MiDialogoColor.Color
             End If
             ' This is set only after OK, so cancelling the dialog keeps the previous colour.
-            colorElegidoSubfamilia = bt_colorsubfamilia.Tag
+            nombre_color = bt_colorsubfamilia.Tag
         End If
     End Sub
     Private Sub picimagensubfamilia_Click(sender As Object, e As EventArgs) Handles picimagensubfamilia.Click
@@ -130,26 +130,26 @@ Partial Public Class frmPrincipal
         End If
     End Function
     Private Sub cb_familias_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cb_familias.SelectedIndexChanged
-        ElCodigoFamiliaLiga = cb_familias.SelectedItem
+        xNomFamiliaseleccionada = cb_familias.SelectedItem
         ' literalConsulta doubles each comillas in the family name so the value stays inside the
         ' literal, and the closing comillas is added here.
-        Dim consulta As String = My.Resources.obtenercodigofamiliaX_ & literalConsulta(CStr(ElCodigoFamiliaLiga)) & My.Resources.comillas
-        Dim dr As DataTableReader = ConsultaBD_DataTableReader(consulta)
+        Dim consulta As String = My.Resources.obtenercodigofamiliaX_ & literalConsulta(CStr(xNomFamiliaseleccionada)) & My.Resources.comillas
+        Dim dr As DataTableReader = bd_sql.ConsultaBD_DataTableReader(consulta)
 
-        ' Only the last row's code is kept. With no rows, CodigoElegido keeps whatever value it
+        ' Only the last row's code is kept. With no rows, xIDFamiliaseleccionadaEnTPV keeps whatever value it
         ' had before.
         While dr.Read
-            CodigoElegido = dr(My.Resources.codigo_de_familia)
+            xIDFamiliaseleccionadaEnTPV = dr(My.Resources.codigo_de_familia)
         End While
 
     End Sub
     Public Sub buscarcodigofamilia()
-        ElCodigoFamiliaLiga = lb_tipofamilia.Text
-        Dim consulta As String = My.Resources.obtenercodigofamiliaX_ & literalConsulta(CStr(ElCodigoFamiliaLiga)) & My.Resources.comillas
-        Dim dr As DataTableReader = ConsultaBD_DataTableReader(consulta)
+        xNomFamiliaseleccionada = lb_tipofamilia.Text
+        Dim consulta As String = My.Resources.obtenercodigofamiliaX_ & literalConsulta(CStr(xNomFamiliaseleccionada)) & My.Resources.comillas
+        Dim dr As DataTableReader = bd_sql.ConsultaBD_DataTableReader(consulta)
 
         While dr.Read
-            CodigoElegido = dr(My.Resources.codigo_de_familia)
+            xIDFamiliaseleccionadaEnTPV = dr(My.Resources.codigo_de_familia)
         End While
         dr.Close()
 
@@ -237,11 +237,11 @@ Partial Public Class frmPrincipal
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         ' After 10 colour toggles the timer stops and resets the count, so enabling it again gives
         ' a full blink run. From the normal colour it ends back on color_boton.
-        If tiempouno >= 10 Then
+        If cont_timer >= 10 Then
             Timer1.Enabled = False
-            tiempouno = 0
+            cont_timer = 0
         Else
-            tiempouno += 1
+            cont_timer += 1
             If visibleboton_anadir_producto = False Then
                 bt_anadir_productos.BackColor = Color.Yellow
                 visibleboton_anadir_producto = True
@@ -259,7 +259,7 @@ Partial Public Class frmPrincipal
     Private Sub frmPrincipal_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' Clearing the shared field lets the next Instance call build a fresh form instead of
         ' activating a closed one.
-        instancia = Nothing
+        _frmPrincipal = Nothing
     End Sub
 
     Private Sub bt_8_Click(sender As Object, e As EventArgs) Handles bt_8.Click, Button24.Click, bt_9.Click, Button25.Click, bt_6.Click, Button26.Click, bt_5.Click, Button27.Click, bt_4.Click, Button28.Click, bt_1.Click, bt_2.Click, bt_3.Click, bt_7.Click, Button32.Click, bt_0.Click, Button33.Click, bt_ce.Click, Button11.Click, Button13.Click, Button10.Click, Button14.Click, Button9.Click, Button15.Click, Button16.Click, Button17.Click, Button5.Click, Button2.Click, Button21.Click, Button22.Click, Button34.Click, Button35.Click, Button36.Click, Button23.Click, Button29.Click, Button30.Click, Button31.Click, Button12.Click
@@ -269,13 +269,13 @@ Partial Public Class frmPrincipal
     Sub EscribirTeclado(ByVal tecla As Object)
         Dim numeroAS As Integer
 
-        If cajadeTextoselecionado Is Nothing = False Then
+        If ctexto_foco Is Nothing = False Then
             ' When the whole text is selected, a key press replaces it, like typing over a
             ' selection. Otherwise the caret moves to the end and keys append.
-            If cajadeTextoselecionado.SelectionLength = cajadeTextoselecionado.Text.Length Then
-                cajadeTextoselecionado.Text = ""
+            If ctexto_foco.SelectionLength = ctexto_foco.Text.Length Then
+                ctexto_foco.Text = ""
             End If
-            cajadeTextoselecionado.SelectionStart = cajadeTextoselecionado.Text.Length
+            ctexto_foco.SelectionStart = ctexto_foco.Text.Length
 
             Dim boton As Button = tecla
             ' Tags longer than one character are named keys: "borrar" maps to backspace (8) and
@@ -291,7 +291,7 @@ Partial Public Class frmPrincipal
             Else
 
                 Dim letrapulsada As Char = boton.Tag
-                Select Case cajadeTextoselecionado.Name
+                Select Case ctexto_foco.Name
                     ' Numeric boxes pass the key through textoSoloNumeros before it is typed.
                     Case txt_posicionpantalla.Name, txt_descripcionnumerica.Name
                         letrapulsada = textoSoloNumeros(boton.Tag)
@@ -301,15 +301,15 @@ Partial Public Class frmPrincipal
             End If
             ' Any error while editing the text is skipped and the box keeps its current text.
             On Error Resume Next
-            If cajadeTextoselecionado.ReadOnly = False Then
+            If ctexto_foco.ReadOnly = False Then
                 ' Backspace removes one character only when there is text, and 13 is never
                 ' appended.
-                If numeroAS = 8 And Len(cajadeTextoselecionado.Text) > 0 Then
-                    cajadeTextoselecionado.Text = cajadeTextoselecionado.Text.Substring(0, Len(cajadeTextoselecionado.Text) - 1)
+                If numeroAS = 8 And Len(ctexto_foco.Text) > 0 Then
+                    ctexto_foco.Text = ctexto_foco.Text.Substring(0, Len(ctexto_foco.Text) - 1)
 
                 Else
 
-                    If numeroAS <> 8 And numeroAS <> 13 Then cajadeTextoselecionado.Text = cajadeTextoselecionado.Text & Chr(numeroAS)
+                    If numeroAS <> 8 And numeroAS <> 13 Then ctexto_foco.Text = ctexto_foco.Text & Chr(numeroAS)
                 End If
             End If
             On Error GoTo 0
@@ -319,13 +319,13 @@ Partial Public Class frmPrincipal
 
     Private Sub txt_posicionpantalla_GotFocus(sender As Object, e As EventArgs) Handles txt_posicionpantalla.GotFocus, txt_descripcionnumerica.GotFocus, txt_nombresubfamilia.GotFocus
         ' The box that gets focus becomes the target of the on-screen keyboard.
-        cajadeTextoselecionado = sender
-        sender.BackColor = colorear.ObtenerColor_Foco
+        ctexto_foco = sender
+        sender.BackColor = m_colorear.ObtenerColor_Foco
         sender.focus()
     End Sub
 
     Private Sub txt_posicionpantalla_LostFocus(sender As Object, e As EventArgs) Handles txt_posicionpantalla.LostFocus, txt_descripcionnumerica.LostFocus, txt_nombresubfamilia.LostFocus
-        sender.BackColor = colorear.ObtenercolorTextBox
+        sender.BackColor = m_colorear.ObtenercolorTextBox
     End Sub
 
 #Region "Nuevoformulario"
@@ -337,12 +337,12 @@ Partial Public Class frmPrincipal
 
             ' Only one form exists at a time. Later calls bring the existing one forward, and
             ' their arguments are ignored.
-            If instancia Is Nothing Then
-                instancia = New frmPrincipal(conexion, disco, proc, idiomaTrad)
+            If _frmPrincipal Is Nothing Then
+                _frmPrincipal = New frmPrincipal(conexion, disco, proc, idiomaTrad)
             Else
-                instancia.Activate()
+                _frmPrincipal.Activate()
             End If
-            Return instancia
+            Return _frmPrincipal
         End Get
     End Property
 
@@ -352,35 +352,35 @@ Partial Public Class frmPrincipal
     Public Sub lanzarPrincipal()
 
         ObtenerdimensionTotales()
-        colorear.ColorearFormulario(Me)
-        redimensionar.ObtenerDimensiones(c_w, c_h)
-        redimensionar.CambiarTamaño(Me, Me.Width, Me.Height, c_w, c_h, True)
+        m_colorear.ColorearFormulario(Me)
+        m_redimensionar.ObtenerDimensiones(nAncho, nAlto)
+        m_redimensionar.CambiarTamaño(Me, Me.Width, Me.Height, nAncho, nAlto, True)
         ' The new size is stored so later resizes scale from the current size, not the design
         ' size.
-        c_w = Me.Width
-        c_h = Me.Height
+        nAncho = Me.Width
+        nAlto = Me.Height
         TraducirMisControles()
-        color_letra = colorear.Obtenercolorletra
-        color_padre = colorear.ObtenercolorHijo
-        color_resalto = colorear.ObtenerColor_Resalto
-        color_boton = colorear.ObtenercolorFondoBoton
-        color_marcoboton = colorear.ObtenerColor_MarcoBoton
-        color_hijo = colorear.ObtenercolorHijo
+        color_letra = m_colorear.Obtenercolorletra
+        color_padre = m_colorear.ObtenercolorHijo
+        color_resalto = m_colorear.ObtenerColor_Resalto
+        color_boton = m_colorear.ObtenercolorFondoBoton
+        color_marcoboton = m_colorear.ObtenerColor_MarcoBoton
+        color_hijo = m_colorear.ObtenercolorHijo
 
-        color_letra = colorear.Obtenercolorletra
-        color_cajatexto = colorear.ObtenercolorTextBox
-        color_foco = colorear.ObtenerColor_Foco
-        color_barra = colorear.ObtenerColor_Barras
+        color_letra = m_colorear.Obtenercolorletra
+        color_cajatexto = m_colorear.ObtenercolorTextBox
+        color_foco = m_colorear.ObtenerColor_Foco
+        color_barra = m_colorear.ObtenerColor_Barras
 
     End Sub
 #Region "traducir"
     Private Sub TraducirMisControles()
         ' Translation runs only when the language differs from the es resource, and it uses
-        ' conexionGlobal.
-        If idiomaTraduccion <> My.Resources.es Then
-            Traducir = New IdiomasNet
+        ' m_conexion.
+        If idiomaTrad <> My.Resources.es Then
+            idiomas = New IdiomasNet
 
-            Traducir.TraducirFormulario(conexionGlobal, Me)
+            idiomas.TraducirFormulario(m_conexion, Me)
         End If
 
     End Sub
@@ -417,11 +417,11 @@ Partial Public Class frmPrincipal
                 If FileName.Length > 0 Then
                     Dim consulta As String = My.Resources.CONEXION & FileName
 
-                    conexionGlobal = New OleDb.OleDbConnection(consulta)
+                    m_conexion = New OleDb.OleDbConnection(consulta)
                     ' If Open fails, no message is shown and the new closed connection stays in
-                    ' conexionGlobal. The outer Catch reports errors from building it.
+                    ' m_conexion. The outer Catch reports errors from building it.
                     Try
-                        conexionGlobal.Open()
+                        m_conexion.Open()
                     Catch ex As Exception
 
                     End Try
@@ -442,9 +442,9 @@ Partial Public Class frmPrincipal
         ' The name is the file name up to its first dot, so "ventas.copia.mdb" gives "ventas".
         ' Connections matching either provider use Database instead, and the result is
         ' upper-cased.
-        nombre = Split(IO.Path.GetFileName(conexionGlobal.DataSource), ".")(0)
-        If LCase(conexionGlobal.ConnectionString).Contains(My.Resources.provider_xlsx) Or LCase(conexionGlobal.ConnectionString).Contains(My.Resources.provider_acces) Then
-            nombre = conexionGlobal.Database
+        nombre = Split(IO.Path.GetFileName(m_conexion.DataSource), ".")(0)
+        If LCase(m_conexion.ConnectionString).Contains(My.Resources.provider_xlsx) Or LCase(m_conexion.ConnectionString).Contains(My.Resources.provider_acces) Then
+            nombre = m_conexion.Database
         End If
 
         obtenerNombreBD = UCase(nombre)

@@ -37,7 +37,7 @@ Partial Public Class frmPrincipal
         ' Puts the form back to the size saved at ResizeBegin, so CambiarTamaño receives the old
         ' size and, separately, the size the user chose.
         Me.Width = nAncho : Me.Height = nAlto
-        objRedimensionarNet.CambiarTamaño(Me, nAncho, nAlto, anchoAux, altoAux, True)
+        m_redimensionar.CambiarTamaño(Me, nAncho, nAlto, anchoAux, altoAux, True)
         ' The size left after rescaling becomes the baseline for the next resize.
         nAncho = Me.Width : nAlto = Me.Height
     End Sub

@@ -110,4 +110,43 @@ Partial Public Class frmPrincipal
     Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
     Friend WithEvents BotonAyuda1 As BotonAyuda.BotonAyuda
 
+    Dim conexionInformes As OleDb.OleDbConnection
+    Dim visibleboton_anadir_producto As Boolean
+
+    ' Empties the subfamily's data before other data is shown.
+    Private Sub limpiarcajas()
+        txt_nombresubfamilia.Text = ""
+        txt_posicionpantalla.Text = ""
+        txt_descripcionnumerica.Text = ""
+        Check_mostrarcaja_si.Checked = False
+        bt_colorsubfamilia.BackColor = color_boton
+        bt_colorsubfamilia.Tag = Nothing
+        picimagensubfamilia.Image = Nothing
+        picimagensubfamilia.Tag = Nothing
+    End Sub
+
+    ' Gives the three text boxes their normal colour, before the focused one is highlighted.
+    Private Sub colorcajatexto()
+        txt_nombresubfamilia.BackColor = color_cajatexto
+        txt_descripcionnumerica.BackColor = color_cajatexto
+        txt_posicionpantalla.BackColor = color_cajatexto
+    End Sub
+
+    ' The form's own size, the baseline of the first scaling.
+    Private Sub ObtenerdimensionTotales()
+        nAncho = Me.Width : nAlto = Me.Height
+    End Sub
+
+    ' A key for a numeric box: a digit gives itself, any other key nothing.
+    Private Function textoSoloNumeros(ByVal tecla As String) As Char
+        If tecla.Length = 1 AndAlso Char.IsDigit(tecla(0)) Then Return tecla(0)
+        Return Nothing
+    End Function
+
+    ' N hides the strings of frmPrincipal.4.vb. By the owner's rule nothing decodes them, so it
+    ' stops with the number of the hidden string.
+    Private Function N(ByVal id As Integer) As String
+        Throw New NotSupportedException("Cadena oculta N(" & id & ")")
+    End Function
+
 End Class
