@@ -81,7 +81,7 @@ Partial Public Class frmPrincipal
 
         prodXsubFamilia = obtenerCodProdXcodSubFamilia(codfamilia_sub)
 
-        Dim strSQL As String = "SELECT codigo_producto AS Codigo_Producto_Incluido, Codigobarras_Producto AS CodBarras_Producto_Incluido, Texto_Boton, Imagen_Producto AS Imagen_Producto_Incluido, Color_Boton FROM Productos WHERE codigo_producto IN (SELECT Producto_Incluido from Productos_Incluidos WHERE Codigo_Producto=" & prodXsubFamilia & ")"
+        Dim strSQL As String = "SELECT Incluido.* from Productos_Incluidos INNER JOIN (SELECT codigo_producto AS Codigo_Producto_Incluido, Codigobarras_Producto AS CodBarras_Producto_Incluido, Texto_Boton, Imagen_Producto AS Imagen_Producto_Incluido, Color_Boton FROM Productos) AS Incluido ON Producto_Incluido = Codigo_Producto_Incluido WHERE Codigo_Producto=" & prodXsubFamilia & ""
 
         Dim listaProductos As New List(Of Object)
         Dim dtrDatos1 As DataTableReader = bd_sql.ConsultaBD_DataTableReader(strSQL)

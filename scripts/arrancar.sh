@@ -1,0 +1,12 @@
+#!/usr/bin/env bash
+# Starts the program: prepares the machine and the database, builds it and runs it under Mono.
+# With no DISPLAY it runs under xvfb-run on display :99.
+set -euo pipefail
+cd "$(dirname "$0")/.."
+bash scripts/preparar.sh
+dotnet build src/SubFamilias.vbproj -nologo -v q
+export MONO_IOMAP=all
+if [ -z "${DISPLAY:-}" ]; then
+    exec xvfb-run -n 99 -s "-screen 0 1280x1024x24" mono src/bin/Debug/net48/SubFamilias.exe
+fi
+exec mono src/bin/Debug/net48/SubFamilias.exe
