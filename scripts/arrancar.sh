@@ -7,6 +7,6 @@ bash scripts/preparar.sh
 dotnet build src/SubFamilias.vbproj -nologo -v q
 export MONO_IOMAP=all
 if [ -z "${DISPLAY:-}" ]; then
-    exec xvfb-run -n 99 -s "-screen 0 1280x1024x24" mono src/bin/Debug/net48/SubFamilias.exe
+    exec xvfb-run -n 99 -s "-screen 0 1280x1024x24 -ac" mono src/bin/Debug/net48/SubFamilias.exe
 fi
 exec mono src/bin/Debug/net48/SubFamilias.exe

@@ -161,7 +161,8 @@ Namespace Global.UtilidadesNet
             Return Leer("Zoom2", SystemColors.ControlLightLight)
         End Function
 
-        ' Paints the form's panels, buttons and text boxes, at any depth, with the scheme.
+        ' Paints the form's panels, buttons and text boxes, at any depth, with the scheme; the
+        ' maker's own controls (user controls) keep their colours.
         Public Sub ColorearFormulario(ByVal formulario As Control)
             For Each control As Control In formulario.Controls
                 If TypeOf control Is Panel Then
@@ -174,7 +175,7 @@ Namespace Global.UtilidadesNet
                     control.BackColor = ObtenercolorTextBox()
                     control.ForeColor = Obtenercolorletra()
                 End If
-                ColorearFormulario(control)
+                If Not TypeOf control Is UserControl Then ColorearFormulario(control)
             Next
         End Sub
 
