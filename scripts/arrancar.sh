@@ -3,6 +3,8 @@
 # With no DISPLAY it runs under xvfb-run on display :99.
 set -euo pipefail
 cd "$(dirname "$0")/.."
+# dotnet and NuGet need a home folder; a run with a bare environment may have no HOME.
+export HOME=${HOME:-$(getent passwd "$(id -u)" | cut -d: -f6)}
 bash scripts/preparar.sh
 dotnet build src/SubFamilias.vbproj -nologo -v q
 export MONO_IOMAP=all

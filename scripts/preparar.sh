@@ -8,7 +8,10 @@ if ! dpkg -s $paquetes > /dev/null 2>&1; then
     apt-get update -qq
     DEBIAN_FRONTEND=noninteractive apt-get install -y -qq --no-install-recommends $paquetes > /dev/null
 fi
-service postgresql start > /dev/null
+# A server ended by force at the close of an earlier run leaves its socket's lock file behind, and a
+# new server refuses to start while the old process lingers.
+su postgres -c "pg_isready -q" || rm -f /var/run/postgresql/.s.PGSQL.*.lock
+service postgresql start
 until su postgres -c "pg_isready -q"; do sleep 1; done
 usuario=${PGUSER:-$(whoami)}
 su postgres -c "psql -tAc \"SELECT 1 FROM pg_roles WHERE rolname = '$usuario'\"" | grep -q 1 || su postgres -c "createuser -s $usuario"

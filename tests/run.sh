@@ -3,6 +3,8 @@
 # empty the tables of the database datos and write their own data.
 set -euo pipefail
 cd "$(dirname "$0")/.."
+# dotnet and NuGet need a home folder; a run with a bare environment may have no HOME.
+export HOME=${HOME:-$(getent passwd "$(id -u)" | cut -d: -f6)}
 bash scripts/preparar.sh
 dotnet build tests/SubFamilias.Tests.vbproj -nologo -v q
 consola=${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe
