@@ -321,9 +321,9 @@ Partial Public Class frmPrincipal
 
         MSGReturn = MsgBox("¿Esta seguro de eliminar la subfamilia   " & txt_nombresubfamilia.Text & "  ??", MsgBoxStyle.OkCancel)
         If MSGReturn = vbOK Then
-            bd_sql.Delete_BD_Local("Subfamilias", "", False, "Codigo_Subfamilia=" & codfamilia_sub)
             Dim prodXsubFamilia As Integer
             prodXsubFamilia = obtenerCodProdXcodSubFamilia(codfamilia_sub)
+            bd_sql.Delete_BD_Local("Subfamilias", "", False, "Codigo_Subfamilia=" & codfamilia_sub)
             bd_sql.Delete_BD_Local("Productos_Incluidos", "", False, "codigo_producto=" & prodXsubFamilia)
             bd_sql.Update_BD_Local("Productos", strSQL, "", False, "Codigo_subfamilia=" & prodXsubFamilia & "", False, "", "", "", -1)
             bd_sql.Update_BD_Local("Productos", strSQL, "", False, "Codigo_subfamilia=" & codfamilia_sub, False, "", "", "", -1)

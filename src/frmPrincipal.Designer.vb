@@ -410,7 +410,7 @@ Partial Class frmPrincipal
         Me.bt_ce.Name = "bt_ce"
         Me.bt_ce.Size = New System.Drawing.Size(60, 60)
         Me.bt_ce.TabIndex = 273
-        Me.bt_ce.Tag = " BORR"
+        Me.bt_ce.Tag = "borrar"
         Me.bt_ce.Text = " BORR"
         Me.bt_ce.UseVisualStyleBackColor = True
         '
@@ -434,7 +434,7 @@ Partial Class frmPrincipal
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(132, 60)
         Me.Button13.TabIndex = 294
-        Me.Button13.Tag = "ESPACIO"
+        Me.Button13.Tag = "espacio"
         Me.Button13.Text = "ESPACIO"
         Me.Button13.UseVisualStyleBackColor = True
         '

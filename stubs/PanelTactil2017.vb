@@ -153,15 +153,12 @@ Namespace Global.PanelTactil2017
 
         Private Sub Mostrar()
             m_celdas.Controls.Clear()
-            Dim ancho As Integer = m_celdas.ClientSize.Width \ Math.Max(1, NumColumnasPanelInterno)
-            Dim alto As Integer = m_celdas.ClientSize.Height \ Math.Max(1, NumFilasPanelInterno)
             For celda As Integer = 0 To Celdas - 1
                 Dim indice As Integer = m_pagina * Celdas + celda
                 If indice >= m_lista.Count Then Exit For
-                Dim elemento As Control = m_lista(indice)
-                elemento.SetBounds((celda Mod NumColumnasPanelInterno) * ancho, (celda \ NumColumnasPanelInterno) * alto, ancho, alto)
-                m_celdas.Controls.Add(elemento)
+                m_celdas.Controls.Add(m_lista(indice))
             Next
+            Colocar()
             Dim paginas As Boolean = m_lista.Count > Celdas
             m_izquierda.Visible = paginas AndAlso MovimientoVisible AndAlso FlechaIzqVisible
             m_derecha.Visible = paginas AndAlso MovimientoVisible AndAlso FlechaDerVisible
@@ -179,8 +176,14 @@ Namespace Global.PanelTactil2017
             Mostrar()
         End Sub
 
-        Private Sub m_celdas_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles m_celdas.Resize
-            Mostrar()
+        ' Puts the shown items in their cells: at each layout of the cells, so also after a
+        ' scaling of the form, which scales the items once more after the cells are resized.
+        Private Sub Colocar() Handles m_celdas.Layout
+            Dim ancho As Integer = m_celdas.ClientSize.Width \ Math.Max(1, NumColumnasPanelInterno)
+            Dim alto As Integer = m_celdas.ClientSize.Height \ Math.Max(1, NumFilasPanelInterno)
+            For celda As Integer = 0 To m_celdas.Controls.Count - 1
+                m_celdas.Controls(celda).SetBounds((celda Mod NumColumnasPanelInterno) * ancho, (celda \ NumColumnasPanelInterno) * alto, ancho, alto)
+            Next
         End Sub
 
     End Class

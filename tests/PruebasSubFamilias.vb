@@ -27,6 +27,7 @@ Public Class PruebasSubFamilias
         Using f = Abrir()
             Assert.Equal({"Cafes", "Refrescos"}, Textos(f.PanelTactil_subfamilias))
             Assert.Equal({"Cafes", "3", "11"}, {f.txt_nombresubfamilia.Text, f.txt_posicionpantalla.Text, f.txt_descripcionnumerica.Text})
+            Assert.Equal(Color.FromArgb(255, 0, 0, 3), f.bt_colorsubfamilia.BackColor)
             Assert.True(f.Check_mostrarcaja_si.Checked)
             Assert.Equal({"Cortado"}, Textos(f.PanelTactil_productos))
         End Using
@@ -118,6 +119,8 @@ Public Class PruebasSubFamilias
             Assert.Contains("Refrescos", Dialogos(Sub() f.cmdeliminar.PerformClick()).Single())
             Assert.Equal({"Cafes"}, Textos(f.PanelTactil_subfamilias))
             Assert.Equal({-1, 0, 0}, Filas("Productos").OrderBy(Function(r) -CInt(r("codigo_subfamilia"))).Select(Function(r) CInt(r("activo"))))
+            Assert.Empty(Incluidos(102))
+            Assert.Equal({500}, Incluidos(101))
         End Using
     End Sub
 
@@ -195,13 +198,15 @@ Public Class PruebasSubFamilias
         Using f = Abrir()
             Assert.Throws(Of NotSupportedException)(Sub() f.cmdnuevo.PerformClick())
             f.txt_nombresubfamilia.Focus()
-            f.EscribirTeclado(New Button With {.Tag = "borrar"})
+            f.bt_ce.PerformClick()
             Assert.Equal("", f.txt_nombresubfamilia.Text)
             f.txt_nombresubfamilia.Text = "Cafes"
             f.txt_nombresubfamilia.SelectAll()
             f.Button18.PerformClick()
-            Assert.Equal("H", f.txt_nombresubfamilia.Text)
-            f.EscribirTeclado(New Button With {.Tag = "borrar"})
+            f.Button13.PerformClick()
+            Assert.Equal("H ", f.txt_nombresubfamilia.Text)
+            f.bt_ce.PerformClick()
+            f.bt_ce.PerformClick()
             Assert.Equal("", f.txt_nombresubfamilia.Text)
         End Using
     End Sub
@@ -244,6 +249,9 @@ Public Class PruebasSubFamilias
             Llamar(f, "OnResizeEnd", EventArgs.Empty)
             Assert.InRange(f.PanelFondo.Width, antes.Width \ 2 - 2, antes.Width \ 2 + 2)
             Assert.InRange(f.PanelFondo.Height, antes.Height \ 2 - 2, antes.Height \ 2 + 2)
+            ' The touch buttons fill the panel's ten columns.
+            Dim celda = f.PanelTactil_subfamilias.Width \ f.PanelTactil_subfamilias.NumColumnasPanelInterno
+            Assert.InRange(Botones(f.PanelTactil_subfamilias)(0).Width, celda - 2, celda + 2)
         End Using
     End Sub
 

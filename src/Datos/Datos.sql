@@ -29,7 +29,7 @@ CREATE VIEW TbCodigosFamilias AS
     FROM TbSubFamilia;
 CREATE VIEW TbCodTiendas AS SELECT cod_subfamilia AS codfam FROM TbSubFamilia;
 CREATE VIEW Subfamilias AS
-    SELECT cod_subfamilia AS Codigo_Subfamilia, NULL::integer AS Color_SubFamilia, nom_imagen AS Imagen_SubFamilia,
+    SELECT cod_subfamilia AS Codigo_Subfamilia, ncajas AS Color_SubFamilia, nom_imagen AS Imagen_SubFamilia,
         numero_caja AS MostrarCajaSi, nombre AS Texto_Boton, ncajas AS PosicionPantalla,
         numero_caja_principal AS DescripcionNumerica
     FROM TbSubFamilia;
