@@ -53,7 +53,7 @@ Partial Public Class frmPrincipal
         Loop
         dtrDatos.Close()
 
-        strSQL = "SELECT Nombre_Familia from Familias WHERE Codigo_Familia=" & codfamilia_sub & ""
+        strSQL = "SELECT Nombre_Familia from Familias WHERE Codigo_Familia IN (SELECT Codigo_Familia FROM Subfamilias WHERE Codigo_Subfamilia=" & codfamilia_sub & ")"
 
         dtrDatos = bd_sql.ConsultaBD_DataTableReader(strSQL)
 
@@ -134,7 +134,7 @@ Partial Public Class frmPrincipal
 
         prodXsubFamilia = obtenerCodProdXcodSubFamilia(codfamilia_sub)
         Dim strSQL1 As String
-        strSQL1 = "SELECT count(Producto_Incluido) as Total from Productos_Incluidos WHERE Producto_Incluido =" & prodXsubFamilia
+        strSQL1 = "SELECT count(Producto_Incluido) as Total from Productos_Incluidos WHERE Codigo_Producto =" & prodXsubFamilia
         Dim dtrDatos1 As DataTableReader = bd_sql.ConsultaBD_DataTableReader(strSQL1)
         Do While dtrDatos1.Read()
             numerofilasinsertadas = dtrDatos1("Total")
@@ -209,7 +209,7 @@ Partial Public Class frmPrincipal
             'realizamos el filtrado aplicando LIKE 
             If texto.Length > 0 Then
                 If campo.Contains(",") Then
-                    Filter = String.Format("codigo_producto LIKE %{0}%", texto)
+                    Filter = String.Format("Convert(codigo_producto, 'System.String') LIKE '%{0}%'", texto)
                 Else
                     Filter = String.Format("{0} LIKE '%{1}%'", campo, texto)
                 End If
@@ -246,9 +246,7 @@ Partial Public Class frmPrincipal
         strSQL = ""
         prodXsubFamilia = obtenerCodProdXcodSubFamilia(codfamilia_sub)
 
-        strSQL = "INSERT INTO Productos_Incluidos (codigo_Producto,producto_Incluido) VALUES (" & prodXsubFamilia & ","
-
-        strSQL = strSQL & " '" & cod_producto & ","
+        strSQL = "codigo_Producto=" & prodXsubFamilia & "|producto_Incluido=" & cod_producto & "|"
         bd_sql.Insert_BD_Local("Productos_Incluidos", strSQL, "", False, "")
 
         cargarproductosincluidos()
@@ -325,7 +323,7 @@ Partial Public Class frmPrincipal
             prodXsubFamilia = obtenerCodProdXcodSubFamilia(codfamilia_sub)
             bd_sql.Delete_BD_Local("Subfamilias", "", False, "Codigo_Subfamilia=" & codfamilia_sub)
             bd_sql.Delete_BD_Local("Productos_Incluidos", "", False, "codigo_producto=" & prodXsubFamilia)
-            bd_sql.Update_BD_Local("Productos", strSQL, "", False, "Codigo_subfamilia=" & prodXsubFamilia & "", False, "", "", "", -1)
+            bd_sql.Update_BD_Local("Productos", strSQL, "", False, "Codigo_producto=" & prodXsubFamilia & "", False, "", "", "", -1)
             bd_sql.Update_BD_Local("Productos", strSQL, "", False, "Codigo_subfamilia=" & codfamilia_sub, False, "", "", "", -1)
             codfamilia_sub = 0
             PantallaInicial()

@@ -34,7 +34,7 @@ Partial Public Class frmPrincipal
         'Accion a realizar:Insertar una nueva Sub-familia
         If tipo_accion = C00001 Then
 
-            If Not comprobarDatosAltaSubfamilia() Then
+            If comprobarDatosAltaSubfamilia() Then
 
 
                 'En caso de que Acepte. 
@@ -76,8 +76,8 @@ Partial Public Class frmPrincipal
                 sql = sql & "ventas=" & 0 & "|"
                 sql = sql & "nom_imagen=" & Nom_fto_SubFamilia & "|"
 
-                ' An empty screen position is stored as 1 in the family table but as 0 in the
-                ' sub-family table below.
+                ' comprobarDatosAltaSubfamilia lets no empty screen position get here, so the
+                ' default 1 (0 in the sub-family table below) is not used.
                 sql = sql & "ncajas=" & IIf(txt_posicionpantalla.Text = "", 1, txt_posicionpantalla.Text) & "|"
                 sql = sql & "numero_caja=" & ncaja_subfamilia & "|"
                 sql = sql & "pertenece_caja=" & pertenece_caja & "|"
@@ -110,7 +110,7 @@ Partial Public Class frmPrincipal
                 sql = sql & "nombre=" & txt_nombresubfamilia.Text & "|"
                 sql = sql & "nom_imagen=" & Nom_fto_SubFamilia & "|"
 
-                ' Empty position gives 0 here, unlike the 1 used for the family row.
+                ' As above, no empty position gets here for the default 0.
                 sql = sql & "ncajas=" & IIf(txt_posicionpantalla.Text = "", 0, txt_posicionpantalla.Text) & "|"
                 sql = sql & "numero_caja=" & ncaja_subfamilia & "|"
                 sql = sql & "pertenece_caja=" & pertenece_caja & "|"
@@ -139,7 +139,7 @@ Partial Public Class frmPrincipal
 
             Dim valores As String = ""
 
-            If Not comprobarDatosAltaSubfamilia() Then
+            If comprobarDatosAltaSubfamilia() Then
 
                 If Check_mostrarcaja_si.Checked = True Then
                     ncaja_subfamilia = 1

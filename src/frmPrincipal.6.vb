@@ -27,7 +27,7 @@ Partial Public Class frmPrincipal
         If dr.Read Then
             Dim elCodigo As Long = IIf(IsDBNull(dr(My.Resources.tag_codigo)), 0, dr(My.Resources.tag_codigo))
             If elCodigo > 0 Then
-                Codigo = IIf(IsDBNull(dr(My.Resources.tag_ultimocodigo)), 1, dr(My.Resources.tag_ultimocodigo) + 1)
+                Codigo = If(IsDBNull(dr(My.Resources.tag_ultimocodigo)), 1, dr(My.Resources.tag_ultimocodigo) + 1)
             End If
         End If
         dr.Close()
@@ -43,7 +43,7 @@ Partial Public Class frmPrincipal
         If dr.Read Then
             Dim elCodigo As Long = IIf(IsDBNull(dr(My.Resources.tag_codigo)), 0, dr(My.Resources.tag_codigo))
             If elCodigo > 0 Then
-                Codigo = IIf(IsDBNull(dr(My.Resources.tag_ultimocodigo)), 1, dr(My.Resources.tag_ultimocodigo) + 1)
+                Codigo = If(IsDBNull(dr(My.Resources.tag_ultimocodigo)), 1, dr(My.Resources.tag_ultimocodigo) + 1)
             End If
         End If
         dr.Close()
@@ -54,7 +54,7 @@ Partial Public Class frmPrincipal
         Dim resultado As Boolean = False
         If txt_nombresubfamilia.Text.Length > 0 Then
             If txt_posicionpantalla.Text.Length > 0 Then
-
+                resultado = True
             Else
                 ' The missing screen position is reported, and focus goes to that box so the user
                 ' can type it.
@@ -141,6 +141,7 @@ Partial Public Class frmPrincipal
         While dr.Read
             xIDFamiliaseleccionadaEnTPV = dr(My.Resources.codigo_de_familia)
         End While
+        dr.Close()
 
     End Sub
     Public Sub buscarcodigofamilia()
@@ -417,13 +418,14 @@ Partial Public Class frmPrincipal
                 If FileName.Length > 0 Then
                     Dim consulta As String = My.Resources.CONEXION & FileName
 
-                    m_conexion = New OleDb.OleDbConnection(consulta)
-                    ' If Open fails, no message is shown and the new closed connection stays in
-                    ' m_conexion. The outer Catch reports errors from building it.
+                    Dim conexionNueva As New OleDb.OleDbConnection(consulta)
+                    ' If Open fails, its error is shown and m_conexion keeps the connection it had.
+                    ' The outer Catch reports errors from building it.
                     Try
-                        m_conexion.Open()
+                        conexionNueva.Open()
+                        m_conexion = conexionNueva
                     Catch ex As Exception
-
+                        MessageBox.Show(My.Resources.mensjae_error_archivo & ex.Message)
                     End Try
 
                 End If

@@ -121,6 +121,7 @@ Partial Public Class frmPrincipal
         Check_mostrarcaja_si.Checked = False
         bt_colorsubfamilia.BackColor = color_boton
         bt_colorsubfamilia.Tag = Nothing
+        If picimagensubfamilia.Image IsNot Nothing Then picimagensubfamilia.Image.Dispose()
         picimagensubfamilia.Image = Nothing
         picimagensubfamilia.Tag = Nothing
     End Sub

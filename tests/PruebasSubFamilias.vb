@@ -24,7 +24,11 @@ Public Class PruebasSubFamilias
 
     <Fact>
     Sub Al_arrancar_muestra_las_subfamilias_y_los_datos_de_la_primera()
+        bd.Insert_BD_Local("Familias", "Codigo_Familia=1|Nombre_Familia=Otros|", "", False, "")
+        bd.Insert_BD_Local("Familias", "Codigo_Familia=7|Nombre_Familia=Bebidas|", "", False, "")
+        bd.GrabacionBD("UPDATE TbSubFamilia SET pertenece_caja = 7")
         Using f = Abrir()
+            Assert.Equal("Bebidas", f.lb_tipofamilia.Text)
             Assert.Equal({"Cafes", "Refrescos"}, Textos(f.PanelTactil_subfamilias))
             Assert.Equal({"Cafes", "3", "11"}, {f.txt_nombresubfamilia.Text, f.txt_posicionpantalla.Text, f.txt_descripcionnumerica.Text})
             Assert.Equal(Color.FromArgb(255, 0, 0, 3), f.bt_colorsubfamilia.BackColor)
@@ -86,14 +90,14 @@ Public Class PruebasSubFamilias
     End Sub
 
     <Fact>
-    Sub Aceptar_sin_posicion_avisa_y_graba_1_en_la_familia_y_0_en_la_subfamilia()
+    Sub Aceptar_sin_posicion_avisa_y_no_graba()
         Using f = Abrir()
             Assert.Throws(Of NotSupportedException)(Sub() f.cmdnuevo.PerformClick())
             Poner(f, "tipo_accion", "Nuevo_registro")
             f.txt_nombresubfamilia.Text = "Zumos"
             Assert.Equal({Global.SubFamilias.My.Resources.faltaposicionparasubfamilia}, Dialogos(Sub() f.bt_aceptar.PerformClick()))
-            Assert.Equal(1, Filas("TbFamilia").Single()("ncajas"))
-            Assert.Equal(0, Filas("TbSubFamilia").Single(Function(r) r("nombre") = "Zumos")("ncajas"))
+            Assert.Empty(Filas("TbFamilia"))
+            Assert.Equal(2, Filas("TbSubFamilia").Count)
         End Using
     End Sub
 
@@ -112,13 +116,16 @@ Public Class PruebasSubFamilias
 
     <Fact>
     Sub Eliminar_confirmado_quita_la_subfamilia_y_da_de_baja_sus_productos_y_cancelado_no()
+        bd.Insert_BD_Local("Productos", "codigo_producto=102|texto_boton=Refrescos|Activo=0|", "", False, "")
+        bd.Insert_BD_Local("Productos", "codigo_producto=503|texto_boton=Te|Activo=0|Codigo_subfamilia=102|", "", False, "")
         Using f = Abrir()
             Pulsar(Botones(f.PanelTactil_subfamilias)(1))
             Assert.Equal(1, Dialogos(Sub() f.cmdeliminar.PerformClick(), DialogResult.Cancel).Count)
             Assert.Equal(2, Filas("TbSubFamilia").Count)
             Assert.Contains("Refrescos", Dialogos(Sub() f.cmdeliminar.PerformClick()).Single())
             Assert.Equal({"Cafes"}, Textos(f.PanelTactil_subfamilias))
-            Assert.Equal({-1, 0, 0}, Filas("Productos").OrderBy(Function(r) -CInt(r("codigo_subfamilia"))).Select(Function(r) CInt(r("activo"))))
+            ' The subfamily's own product and its products go inactive; 503, of subfamily 102, not.
+            Assert.Equal({-1, 0, -1, 0, 0}, Filas("Productos").OrderBy(Function(r) r("codigo_producto")).Select(Function(r) CInt(r("activo"))))
             Assert.Empty(Incluidos(102))
             Assert.Equal({500}, Incluidos(101))
         End Using
@@ -153,13 +160,13 @@ Public Class PruebasSubFamilias
     End Sub
 
     <Fact>
-    Sub Pulsar_un_producto_incluido_que_ya_incluye_a_mas_de_uno_lo_anade_sin_preguntar()
+    Sub Pulsar_un_producto_de_una_subfamilia_que_incluye_mas_de_uno_lo_anade_sin_preguntar()
+        bd.Insert_BD_Local("Productos_Incluidos", "Codigo_Producto=101|Producto_Incluido=502|", "", False, "")
         bd.Insert_BD_Local("Productos_Incluidos", "Codigo_Producto=900|Producto_Incluido=101|", "", False, "")
-        bd.Insert_BD_Local("Productos_Incluidos", "Codigo_Producto=901|Producto_Incluido=101|", "", False, "")
         Using f = Abrir()
-            Assert.Empty(Dialogos(Sub() Pulsar(Botones(f.PanelTactil_productos).Single())))
-            Assert.Equal({500, 500}, Incluidos(101))
-            Assert.Equal({"Cortado", "Cortado"}, Textos(f.PanelTactil_productos))
+            Assert.Empty(Dialogos(Sub() Pulsar(Botones(f.PanelTactil_productos)(0))))
+            Assert.Equal({500, 500, 502}, Incluidos(101).OrderBy(Function(c) c))
+            Assert.Equal({"Cortado", "Cortado", "Solo"}, Textos(f.PanelTactil_productos).OrderBy(Function(t) t))
         End Using
     End Sub
 
@@ -172,6 +179,8 @@ Public Class PruebasSubFamilias
             Assert.Equal({"Cortado", "Cola"}, FilasDeLaLista(f))
             Assert.Empty(Dialogos(Sub() f.ct_buscar_n.Text = "D'O"))
             Assert.Equal({"Cafe D'Oro"}, FilasDeLaLista(f))
+            Assert.Empty(Dialogos(Sub() f.Filtrar_DataGridView("1", "codigo_producto,Descripcion", f.grid_productos)))
+            Assert.Equal({"Cola"}, FilasDeLaLista(f))
         End Using
     End Sub
 
@@ -285,9 +294,24 @@ Public Class PruebasSubFamilias
     End Sub
 
     <Fact>
+    Sub Una_base_que_no_se_abre_avisa_y_deja_la_conexion_que_habia()
+        Dim fichero = IO.Path.Combine(IO.Path.GetTempPath(), "subfamilias-sin-base.mdb")
+        IO.File.WriteAllBytes(fichero, {})
+        Using f = Abrir()
+            Dim antes = Campo(f, "m_conexion")
+            Dim avisos = Dialogos(Sub() Llamar(f, "AbrirArchivoOpen"), fichero:=fichero)
+            Assert.StartsWith(Global.SubFamilias.My.Resources.mensjae_error_archivo, avisos.Single())
+            Assert.Same(antes, Campo(f, "m_conexion"))
+        End Using
+    End Sub
+
+    <Fact>
     Sub Los_codigos_nuevos_empiezan_en_1_y_siguen_al_mayor()
         Datos()
         Using f = Abrir()
+            Assert.Equal({1L, 1L}, {f.ObtenerCodigoProducto(), f.ObtenerCodigoSubFamilia()})
+            bd.Insert_BD_Local("TbFamilia", "nombre=Sin codigo|", "", False, "")
+            bd.Insert_BD_Local("TbSubFamilia", "nombre=Sin codigo|", "", False, "")
             Assert.Equal({1L, 1L}, {f.ObtenerCodigoProducto(), f.ObtenerCodigoSubFamilia()})
             bd.Insert_BD_Local("TbFamilia", "cod_producto=41|", "", False, "")
             bd.Insert_BD_Local("TbSubFamilia", "cod_subfamilia=9|", "", False, "")

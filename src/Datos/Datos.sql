@@ -31,5 +31,5 @@ CREATE VIEW TbCodTiendas AS SELECT cod_subfamilia AS codfam FROM TbSubFamilia;
 CREATE VIEW Subfamilias AS
     SELECT cod_subfamilia AS Codigo_Subfamilia, ncajas AS Color_SubFamilia, nom_imagen AS Imagen_SubFamilia,
         numero_caja AS MostrarCajaSi, nombre AS Texto_Boton, ncajas AS PosicionPantalla,
-        numero_caja_principal AS DescripcionNumerica
+        numero_caja_principal AS DescripcionNumerica, pertenece_caja AS Codigo_Familia
     FROM TbSubFamilia;
