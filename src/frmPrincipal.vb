@@ -144,8 +144,8 @@ Partial Public Class frmPrincipal
         Return Nothing
     End Function
 
-    ' N hides the strings of frmPrincipal.4.vb. By the owner's rule nothing decodes them, so it
-    ' stops with the number of the hidden string.
+    ' N hides the strings of frmPrincipal.Edicion.vb. Nothing here decodes them, so it stops
+    ' with the number of the hidden string.
     Private Function N(ByVal id As Integer) As String
         Throw New NotSupportedException("Cadena oculta N(" & id & ")")
     End Function
