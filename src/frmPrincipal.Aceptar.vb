@@ -8,8 +8,8 @@ Partial Public Class frmPrincipal
 
     Dim tipo_accion As String
     ' The actions that Bt_Aceptar_Click carries out, and the tables it writes.
-    Const C00001 As String = "Nuevo_registro"
-    Const C00002 As String = "Modificar_registro"
+    Const accionNuevoRegistro As String = "Nuevo_registro"
+    Const accionModificarRegistro As String = "Modificar_registro"
     Const tablaFamilia As String = "TbFamilia"
     Const tablaFamiliaEspecial As String = "TbFamiliaEspecial"
     Const tablaSubFamilia As String = "TbSubFamilia"
@@ -32,7 +32,7 @@ Partial Public Class frmPrincipal
 
 
         'Accion a realizar:Insertar una nueva Sub-familia
-        If tipo_accion = C00001 Then
+        If tipo_accion = accionNuevoRegistro Then
 
             If comprobarDatosAltaSubfamilia() Then
 
@@ -135,7 +135,7 @@ Partial Public Class frmPrincipal
         'Accion a realizar:Modificar un elemento 
         '=============================================
 
-        If tipo_accion = C00002 Then
+        If tipo_accion = accionModificarRegistro Then
 
             Dim valores As String = ""
 

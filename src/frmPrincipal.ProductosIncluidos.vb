@@ -365,7 +365,7 @@ Partial Public Class frmPrincipal
         cb_familias.Left = lb_tipofamilia.Left
 
         cb_familias.SelectedIndex = 0
-        tipo_accion = "Nuevo_registro"
+        tipo_accion = accionNuevoRegistro
         cargarultimocodigo()
 
 
