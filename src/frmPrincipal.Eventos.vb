@@ -263,7 +263,7 @@ Partial Public Class frmPrincipal
         _frmPrincipal = Nothing
     End Sub
 
-    Private Sub bt_8_Click(sender As Object, e As EventArgs) Handles bt_8.Click, Button24.Click, bt_9.Click, Button25.Click, bt_6.Click, Button26.Click, bt_5.Click, Button27.Click, bt_4.Click, Button28.Click, bt_1.Click, bt_2.Click, bt_3.Click, bt_7.Click, Button32.Click, bt_0.Click, Button33.Click, bt_ce.Click, Button11.Click, Button13.Click, Button10.Click, Button14.Click, Button9.Click, Button15.Click, Button16.Click, Button17.Click, Button5.Click, Button2.Click, Button21.Click, Button22.Click, Button34.Click, Button35.Click, Button36.Click, Button23.Click, Button29.Click, Button30.Click, Button31.Click, Button12.Click, Button8.Click, Button7.Click, Button6.Click, Button18.Click, Button19.Click, Button20.Click
+    Private Sub Teclado_Click(sender As Object, e As EventArgs) Handles bt_8.Click, Button24.Click, bt_9.Click, Button25.Click, bt_6.Click, Button26.Click, bt_5.Click, Button27.Click, bt_4.Click, Button28.Click, bt_1.Click, bt_2.Click, bt_3.Click, bt_7.Click, Button32.Click, bt_0.Click, Button33.Click, bt_ce.Click, Button11.Click, Button13.Click, Button10.Click, Button14.Click, Button9.Click, Button15.Click, Button16.Click, Button17.Click, Button5.Click, Button2.Click, Button21.Click, Button22.Click, Button34.Click, Button35.Click, Button36.Click, Button23.Click, Button29.Click, Button30.Click, Button31.Click, Button12.Click, Button8.Click, Button7.Click, Button6.Click, Button18.Click, Button19.Click, Button20.Click
         EscribirTeclado(sender)
     End Sub
 
@@ -318,14 +318,14 @@ Partial Public Class frmPrincipal
 
     End Sub
 
-    Private Sub txt_posicionpantalla_GotFocus(sender As Object, e As EventArgs) Handles txt_posicionpantalla.GotFocus, txt_descripcionnumerica.GotFocus, txt_nombresubfamilia.GotFocus
+    Private Sub CajasTexto_GotFocus(sender As Object, e As EventArgs) Handles txt_posicionpantalla.GotFocus, txt_descripcionnumerica.GotFocus, txt_nombresubfamilia.GotFocus
         ' The box that gets focus becomes the target of the on-screen keyboard.
         ctexto_foco = sender
         sender.BackColor = m_colorear.ObtenerColor_Foco
         sender.focus()
     End Sub
 
-    Private Sub txt_posicionpantalla_LostFocus(sender As Object, e As EventArgs) Handles txt_posicionpantalla.LostFocus, txt_descripcionnumerica.LostFocus, txt_nombresubfamilia.LostFocus
+    Private Sub CajasTexto_LostFocus(sender As Object, e As EventArgs) Handles txt_posicionpantalla.LostFocus, txt_descripcionnumerica.LostFocus, txt_nombresubfamilia.LostFocus
         sender.BackColor = m_colorear.ObtenercolorTextBox
     End Sub
 

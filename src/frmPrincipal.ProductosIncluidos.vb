@@ -263,7 +263,7 @@ Partial Public Class frmPrincipal
         PantallaInicial()
     End Sub
 
-    Private Sub grdProductos_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles grid_productos.CellClick
+    Private Sub grid_productos_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles grid_productos.CellClick
         Dim MSGReturn As MsgBoxResult
         Dim strSQL As String
         Dim prodXsubFamilia As Integer
