@@ -28,7 +28,6 @@ Partial Public Class frmPrincipal
 
         Dim sql As String = ""
         Dim ordensql As Integer = 1
-        Dim filtro As String = ""
 
 
         'Accion a realizar:Insertar una nueva Sub-familia

@@ -95,7 +95,7 @@ Partial Public Class frmPrincipal
         ' The family chooser sits where the family label was, so the label is hidden first.
         cb_familias.Top = lb_tipofamilia.Top
         cb_familias.Left = lb_tipofamilia.Left
-        Dim z = txt_nombresubfamilia.Focus()
+        txt_nombresubfamilia.Focus()
         txt_nombresubfamilia.BackColor = color_foco
         txt_descripcionnumerica.BackColor = color_cajatexto
         ' ultimafamilia is read as 1-based: 1 selects the first family, 0 gives -1 and leaves

@@ -58,7 +58,7 @@ Partial Public Class frmPrincipal
             Else
                 ' The missing screen position is reported, and focus goes to that box so the user
                 ' can type it.
-                Dim boton_pulsado As MsgBoxResult = MsgBox(My.Resources.faltaposicionparasubfamilia, MsgBoxStyle.Information, My.Resources.aviso)
+                MsgBox(My.Resources.faltaposicionparasubfamilia, MsgBoxStyle.Information, My.Resources.aviso)
                 txt_posicionpantalla.Focus()
 
             End If
@@ -95,17 +95,15 @@ Partial Public Class frmPrincipal
 
             Dim ficheroCompleto As String = nuevoFicheroOpen.FileName
             If ficheroCompleto.Length > 0 Then
-                If ficheroCompleto.Length > 0 Then
-                    If tamañoImagenCorrecto(ficheroCompleto) = True Then
-                        ' The full path is stored in Tag before loading, so the chosen file stays
-                        ' available after the picture is shown.
-                        picimagensubfamilia.Tag = ficheroCompleto
-                        picimagensubfamilia.Load(ficheroCompleto)
+                If tamañoImagenCorrecto(ficheroCompleto) = True Then
+                    ' The full path is stored in Tag before loading, so the chosen file stays
+                    ' available after the picture is shown.
+                    picimagensubfamilia.Tag = ficheroCompleto
+                    picimagensubfamilia.Load(ficheroCompleto)
 
-                    Else
-                        Dim boton_pulsado As MsgBoxResult = MsgBox(My.Resources.tamaño_imagen_demasiado_grande, MsgBoxStyle.Information, My.Resources.aviso_imagen)
+                Else
+                    MsgBox(My.Resources.tamaño_imagen_demasiado_grande, MsgBoxStyle.Information, My.Resources.aviso_imagen)
 
-                    End If
                 End If
 
             End If
@@ -133,7 +131,7 @@ Partial Public Class frmPrincipal
         xNomFamiliaseleccionada = cb_familias.SelectedItem
         ' literalConsulta doubles each comillas in the family name so the value stays inside the
         ' literal, and the closing comillas is added here.
-        Dim consulta As String = My.Resources.obtenercodigofamiliaX_ & literalConsulta(CStr(xNomFamiliaseleccionada)) & My.Resources.comillas
+        Dim consulta As String = My.Resources.obtenercodigofamiliaX_ & literalConsulta(xNomFamiliaseleccionada) & My.Resources.comillas
         Dim dr As DataTableReader = bd_sql.ConsultaBD_DataTableReader(consulta)
 
         ' Only the last row's code is kept. With no rows, xIDFamiliaseleccionadaEnTPV keeps whatever value it
@@ -146,7 +144,7 @@ Partial Public Class frmPrincipal
     End Sub
     Public Sub buscarcodigofamilia()
         xNomFamiliaseleccionada = lb_tipofamilia.Text
-        Dim consulta As String = My.Resources.obtenercodigofamiliaX_ & literalConsulta(CStr(xNomFamiliaseleccionada)) & My.Resources.comillas
+        Dim consulta As String = My.Resources.obtenercodigofamiliaX_ & literalConsulta(xNomFamiliaseleccionada) & My.Resources.comillas
         Dim dr As DataTableReader = bd_sql.ConsultaBD_DataTableReader(consulta)
 
         While dr.Read

@@ -72,8 +72,6 @@ Partial Public Class frmPrincipal
         Panel_productosincluidos.Top = Lb_situacion.Top
         Panel_productosincluidos.Left = Lb_situacion.Left
 
-        Dim listaObjetos As New List(Of Object)
-
         lb_texto_familia.Text = txt_nombresubfamilia.Text
 
 
@@ -127,7 +125,6 @@ Partial Public Class frmPrincipal
     End Sub
     Public Sub objproductosincluidos_Click(sender As Object, contenedor As ObjetoPanel) Handles objproductosincluidos.ClickBoton
         Dim valor As Long = contenedor.Valor
-        Dim texto As String = contenedor.TextoLabel
         Dim MSGReturn As String
         Dim numerofilasinsertadas As Integer
         Dim prodXsubFamilia As Integer
@@ -222,8 +219,7 @@ Partial Public Class frmPrincipal
             Return m_BindingSource.Count
         Catch ex As Exception
             'si hay error mostramos el mensaje error
-            Dim Msg As MsgBoxResult
-            Msg = MsgBox(ex.Message.ToString, vbCritical)
+            MsgBox(ex.Message, vbCritical)
         End Try
         Return 0
     End Function
@@ -241,9 +237,7 @@ Partial Public Class frmPrincipal
         Dim strSQL As String
         Dim rowIndex As Integer = grid_productos.CurrentRow.Index
         Dim cod_producto As String = grid_productos.Rows(rowIndex).Cells(0).Value.ToString
-        Dim descripcion As String = grid_productos.Rows(rowIndex).Cells(1).Value.ToString
         Dim prodXsubFamilia As Integer
-        strSQL = ""
         prodXsubFamilia = obtenerCodProdXcodSubFamilia(codfamilia_sub)
 
         strSQL = "codigo_Producto=" & prodXsubFamilia & "|producto_Incluido=" & cod_producto & "|"
@@ -264,21 +258,18 @@ Partial Public Class frmPrincipal
     End Sub
 
     Private Sub grid_productos_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles grid_productos.CellClick
-        Dim MSGReturn As MsgBoxResult
         Dim strSQL As String
         Dim prodXsubFamilia As Integer
 
         If e.RowIndex > -1 Then
             Dim rowIndex As Integer = e.RowIndex
             Dim cod_producto As String = grid_productos.Rows(rowIndex).Cells(0).Value.ToString
-            Dim descripcion As String = grid_productos.Rows(rowIndex).Cells(1).Value.ToString
 
 
-            strSQL = ""
             prodXsubFamilia = obtenerCodProdXcodSubFamilia(codfamilia_sub)
 
             If PerteneASubfamilia(prodXsubFamilia, cod_producto) = True Then
-                MSGReturn = MsgBox("Ya existe dentro de la subfamilia", vbInformation, "ERROR")
+                MsgBox("Ya existe dentro de la subfamilia", vbInformation, "ERROR")
 
             Else
                 strSQL = "codigo_Producto=" & prodXsubFamilia & "|producto_Incluido=" & cod_producto & "|"
