@@ -195,9 +195,9 @@ Partial Public Class frmPrincipal
     End Sub
 
     Private Sub txt_nombresubfamilia_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_nombresubfamilia.KeyPress
-        ' Enter (13) and Tab (9) move on through the boxes in the order name, numeric description,
+        ' Enter and Tab move on through the boxes in the order name, numeric description,
         ' screen position.
-        If Asc(e.KeyChar) = 13 Or Asc(e.KeyChar) = 9 Then
+        If Asc(e.KeyChar) = Keys.Enter Or Asc(e.KeyChar) = Keys.Tab Then
             colorcajatexto()
             txt_descripcionnumerica.Focus()
             txt_descripcionnumerica.BackColor = color_foco
@@ -205,7 +205,7 @@ Partial Public Class frmPrincipal
     End Sub
 
     Private Sub txt_descripcionnumerica_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_descripcionnumerica.KeyPress
-        If Asc(e.KeyChar) = 13 Or Asc(e.KeyChar) = 9 Then
+        If Asc(e.KeyChar) = Keys.Enter Or Asc(e.KeyChar) = Keys.Tab Then
             txt_posicionpantalla.Focus()
             colorcajatexto()
             txt_posicionpantalla.BackColor = color_foco
@@ -277,14 +277,14 @@ Partial Public Class frmPrincipal
             ctexto_foco.SelectionStart = ctexto_foco.Text.Length
 
             Dim boton As Button = tecla
-            ' Tags longer than one character are named keys: "borrar" maps to backspace (8) and
-            ' "espacio" to space (32). A one-character tag is the character typed.
+            ' Tags longer than one character are named keys: "borrar" maps to backspace and
+            ' "espacio" to space. A one-character tag is the character typed.
             If boton.Tag.Length > 1 Then
                 If boton.Tag = "borrar" Then
-                    numeroAS = 8
+                    numeroAS = Keys.Back
                 Else
                     If boton.Tag = "espacio" Then
-                        numeroAS = 32
+                        numeroAS = Keys.Space
                     End If
                 End If
             Else
@@ -301,14 +301,14 @@ Partial Public Class frmPrincipal
             ' Any error while editing the text is skipped and the box keeps its current text.
             On Error Resume Next
             If ctexto_foco.ReadOnly = False Then
-                ' Backspace removes one character only when there is text, and 13 is never
+                ' Backspace removes one character only when there is text, and Enter is never
                 ' appended.
-                If numeroAS = 8 And Len(ctexto_foco.Text) > 0 Then
+                If numeroAS = Keys.Back And Len(ctexto_foco.Text) > 0 Then
                     ctexto_foco.Text = ctexto_foco.Text.Substring(0, Len(ctexto_foco.Text) - 1)
 
                 Else
 
-                    If numeroAS <> 8 And numeroAS <> 13 Then ctexto_foco.Text = ctexto_foco.Text & Chr(numeroAS)
+                    If numeroAS <> Keys.Back And numeroAS <> Keys.Enter Then ctexto_foco.Text = ctexto_foco.Text & Chr(numeroAS)
                 End If
             End If
             On Error GoTo 0
