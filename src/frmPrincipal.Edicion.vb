@@ -76,9 +76,7 @@ Partial Public Class frmPrincipal
         bt_salir.Visible = False
         ' Accept and Cancel take the places of the New and Modify buttons hidden above.
         bt_aceptar.Top = cmdnuevo.Top
-        bt_aceptar.Left = bt_aceptar.Left
         bt_cancelar.Top = cmdmodificar.Top
-        bt_cancelar.Left = bt_cancelar.Left
 
         Check_mostrarcaja_si.Enabled = True
 

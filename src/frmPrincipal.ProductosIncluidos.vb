@@ -331,10 +331,8 @@ Partial Public Class frmPrincipal
         bt_salir.Visible = False
 
         bt_aceptar.Top = cmdnuevo.Top
-        bt_aceptar.Left = bt_aceptar.Left
 
         bt_cancelar.Top = cmdmodificar.Top
-        bt_cancelar.Left = bt_cancelar.Left
 
 
         lb_tipofamilia.Visible = False
